@@ -524,7 +524,7 @@ Public Class WatchportHComm
 
 
     Public Class RxPayloadEvent
-        Public [Event] As New Threading.ManualResetEvent(False)
+        Public [Event] As New System.Threading.ManualResetEvent(False)
         Public RxFrame As String = Nothing
 
         Public Sub [Set](ByVal RxFrame As String)

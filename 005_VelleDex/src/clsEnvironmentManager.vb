@@ -850,7 +850,7 @@ Public Class clsEnvironmentManager
             taResultDtl.Connection.Close()
 
             mCurrentState = CtrlState.Shutdown
-            mEventQueue.Enqueue(New CtrlEvent(CtrlEventId.StatusChange), mCurrentState)
+            mEventQueue.Enqueue(New CtrlEvent(CtrlEventId.StatusChange, mCurrentState))
             Shutdown()
         Catch ex As Exception
             AppLogger.LogMsgUncond(LogLevel.ERR, "clsEnvironmentManager.EndEnvironmentCycle:  {0}", ex.ToString)
@@ -1024,7 +1024,7 @@ Public Class clsEnvironmentManager
             If CurStep.StepEventHumid <> TestStep.StepActionEventHumid.Humidity Then Exit Try
             If CurStep.HumidPhaseStat = TestStep.PhaseStatus.Complete Then Exit Try
 
-            If CurStep.Action = "Adjust" Then
+            If CurStep.ActionHumid = "Adjust" Then
                 If pActHumid = CurStep.MinTargetPctHumid Then
                     ' Mark done, step complete, write result
                     CurStep.HumidPhaseStat = TestStep.PhaseStatus.Complete
@@ -1043,7 +1043,7 @@ Public Class clsEnvironmentManager
                     End If
                 End If
 
-            ElseIf CurStep.Action = "Maintain" Then
+            ElseIf CurStep.ActionHumid = "Maintain" Then
                 ' Humidity uses a 1-point margin. For MinTargetPctHumid 40, mist is requested
                 ' below 41 and stopped above MaxTargetPctHumid minus 1.
                 If pActHumid < CurStep.MinTargetPctHumid + 1 Then

@@ -542,7 +542,7 @@ Public Class clsValveTestManager : Inherits ThreadManager
                 ' Waits up to 10 × 100 ms, about 1 s per valve test, for rwProfileDetl to be set
                 ' from another thread, then starts the test even if it is still Nothing.
                 While vt.rwProfileDetl Is Nothing
-                    Threading.Thread.Sleep(100)
+                    System.Threading.Thread.Sleep(100)
 
                     timerCtr += 1
                     If timerCtr = 10 Then

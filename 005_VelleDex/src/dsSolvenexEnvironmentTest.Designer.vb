@@ -513,6 +513,33 @@ Partial Public Class dsSolvenexEnvironmentTest
         Return type
     End Function
     
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub ProfileMasterRowChangeEventHandler(ByVal sender As Object, ByVal e As ProfileMasterRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub ProfileDetail1RowChangeEventHandler(ByVal sender As Object, ByVal e As ProfileDetail1RowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub ProfileValveTestDtlRowChangeEventHandler(ByVal sender As Object, ByVal e As ProfileValveTestDtlRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub ResultValveIDRowChangeEventHandler(ByVal sender As Object, ByVal e As ResultValveIDRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub ProfileDetailRowChangeEventHandler(ByVal sender As Object, ByVal e As ProfileDetailRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub ResultMasterRowChangeEventHandler(ByVal sender As Object, ByVal e As ResultMasterRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub ResultDetailRowChangeEventHandler(ByVal sender As Object, ByVal e As ResultDetailRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub CanProfileDtlRowChangeEventHandler(ByVal sender As Object, ByVal e As CanProfileDtlRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub CanBusCommandsRowChangeEventHandler(ByVal sender As Object, ByVal e As CanBusCommandsRowChangeEvent)
+    
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>

@@ -260,7 +260,7 @@ Partial Class frmCANBus01
         Me.dgvCanBusValves.RowsDefaultCellStyle = DataGridViewCellStyle30
         Me.dgvCanBusValves.Size = New System.Drawing.Size(629, 88)
         Me.dgvCanBusValves.TabIndex = 38
-        Me.dgvCanBusValves.Visible = False
+        Me.dgvCanBusValves.Visible = True
         '
         'dgbtn
         '

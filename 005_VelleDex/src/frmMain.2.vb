@@ -52,7 +52,7 @@ Partial Public Class frmMain
             ' Gives the DAQ at most 3 x 250 ms = 750 ms to leave the Running state, then carries
             ' on regardless.
             While gOmegaDAQState = clsOmega2401DAQ.CtrlState.Running
-                Threading.Thread.Sleep(250)
+                System.Threading.Thread.Sleep(250)
                 ctr += 1
                 If ctr >= 3 Then Exit While
             End While
@@ -65,7 +65,7 @@ Partial Public Class frmMain
             ' Allows up to 5 x 500 ms = 2.5 s for the DAQ to report disconnected before the final
             ' shutdown.
             While mOmegaDAQ.IsConnected
-                Threading.Thread.Sleep(500)
+                System.Threading.Thread.Sleep(500)
                 ctr += 1
                 If ctr >= 5 Then Exit While
             End While
@@ -77,22 +77,22 @@ Partial Public Class frmMain
             ' Unlike the DAQ waits, these loops have no iteration limit. Closing blocks until each
             ' controller stops reporting IsRunning.
             While mPressureCtrl.IsRunning
-                Threading.Thread.Sleep(250)
+                System.Threading.Thread.Sleep(250)
             End While
 
             While mDigIOctrl.IsRunning
-                Threading.Thread.Sleep(250)
+                System.Threading.Thread.Sleep(250)
             End While
 
             If mValveTestMgr IsNot Nothing Then
                 While mValveTestMgr.IsRunning
-                    Threading.Thread.Sleep(250)
+                    System.Threading.Thread.Sleep(250)
                 End While
             End If
 
             If mEnvironmentMgr IsNot Nothing Then
                 While mEnvironmentMgr.IsRunning
-                    Threading.Thread.Sleep(250)
+                    System.Threading.Thread.Sleep(250)
                 End While
             End If
 
@@ -197,7 +197,7 @@ Partial Public Class frmMain
             Dim ctr = 0
             While Not mOmegaDAQ.IsConnected
                 ctr += 1
-                Threading.Thread.Sleep(250)
+                System.Threading.Thread.Sleep(250)
                 If ctr > 12 Then Exit While
             End While
 
@@ -272,9 +272,15 @@ Partial Public Class frmMain
     End Sub
     Private Sub GetAllProfiles()
         Try
+            ' Clearing detaches the selected row, which the environment manager may share, so
+            ' both are pointed at the reloaded row with the same key.
+            Dim OldRow As dsSolvenexEnvironmentTest.ProfileMasterRow = rwProfileMaster
+            Dim SelKey As Integer = If(OldRow Is Nothing, -1, OldRow.ProfileKey)
             ' Clearing first stops repeated calls from adding duplicate rows.
             dsSolvenex.ProfileMaster.Clear()
             taProfileMaster.FillByStatus(dsSolvenex.ProfileMaster, "Active")
+            rwProfileMaster = dsSolvenex.ProfileMaster.FindByProfileKey(SelKey)
+            If OldRow IsNot Nothing AndAlso mEnvironmentMgr.rwProfileMstr Is OldRow Then mEnvironmentMgr.rwProfileMstr = rwProfileMaster
             ' After a reload no profile is selected.
             cboSelectTest.SelectedIndex = -1
 

@@ -393,7 +393,7 @@ Partial Public Class frmMain
         Dim AppendString As String _
             , TimeStr As String
         Dim vlv As clsValve
-        Dim vt As clsValveTest
+        Dim vt As clsValve
 
         Try
             For Each vlv In pValveTest.ValvesInGroup
@@ -557,7 +557,7 @@ Partial Public Class frmMain
             ' Turning cooling on first turns heat off. This mirrors Heat_OnOff and does not loop,
             ' because turning heat off never calls Cool_OnOff.
             If TurnOn And HeatIsOn Then Heat_OnOff(CByte(My.Settings.HeatOutputPin), False)
-            oc = New OutputChange(CByte(9), TurnOn)
+            oc = New OutputChange(CByte(pOutputPin), TurnOn)
             CoolIsOn = TurnOn
             mDigIOctrl.SendPacket("Msg", 1, oc.XmlSerialize)
             SetHeatingLabelValue(HeatIsOn)

@@ -212,6 +212,7 @@ Partial Public Class frmMain
             frm.ShowDialog()
             If IPAddrChanged Then
                 IPAddrChanged = False
+                StartDigIOctrl()
             End If
             ' The connection string and the profile list are reloaded after every setup dialog,
             ' whether or not anything changed.

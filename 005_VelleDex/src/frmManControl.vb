@@ -540,7 +540,7 @@ Public Class frmManControl
                     ' the two methods do not call each other back and forth.
                     If TurnOn And HeatIsOn Then Heat_OnOff(CByte(My.Settings.HeatOutputPin), False)
 
-                    Dim ValveChg As New OutputChange(9, TurnOn)
+                    Dim ValveChg As New OutputChange(CByte(pOutputPin), TurnOn)
 
                     CoolIsOn = TurnOn
                     mDigIOctrl.SendPacket("Msg", 1, ValveChg.XmlSerialize)

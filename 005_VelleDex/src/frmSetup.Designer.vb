@@ -141,7 +141,7 @@ Partial Class frmSetup
         Me.btnManageCanCmds.TabIndex = 26
         Me.btnManageCanCmds.Text = "CanBus Commands"
         Me.btnManageCanCmds.UseVisualStyleBackColor = True
-        Me.btnManageCanCmds.Visible = False
+        Me.btnManageCanCmds.Visible = True
         '
         'lblVersion
         '

@@ -74,7 +74,7 @@ Public Class frmSetup
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        DialogResult = Windows.Forms.DialogResult.Cancel
+        DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
 
@@ -162,7 +162,7 @@ Public Class frmSetup
 
             If txtServerName.Text.Trim = "" Then
                 If BigMessageBox.Show("The SQL Server Name is blank. Continue?", "Warning...", _
-                           MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) <> Windows.Forms.DialogResult.Yes Then
+                           MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) <> System.Windows.Forms.DialogResult.Yes Then
                     txtServerName.Select()
                     Return False
                 End If
@@ -184,7 +184,7 @@ Public Class frmSetup
             ' timeout changed from "300" to "0300" counts as an untested change.
             If mTestedSQLConnectionString <> ConnString Then
                 If BigMessageBox.Show("The SQL Connection String has been changed without Testing.  Continue without testing?", "Warning...", _
-                           MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) <> Windows.Forms.DialogResult.Yes Then
+                           MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) <> System.Windows.Forms.DialogResult.Yes Then
                     txtServerName.Focus()
                     Return False
                 End If
@@ -234,14 +234,14 @@ Public Class frmSetup
     Private Function EditIP(ByVal IPtxtbox As TextBox) As Boolean
         Dim Result As Boolean = True
         If IPtxtbox.Text.Trim = "" Then
-            If BigMessageBox.Show("A section of the IP address has not been entered. Continue?", "Warning...", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) <> Windows.Forms.DialogResult.Yes Then
+            If BigMessageBox.Show("A section of the IP address has not been entered. Continue?", "Warning...", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) <> System.Windows.Forms.DialogResult.Yes Then
                 IPtxtbox.Select()
                 Result = False
             Else
                 IPtxtbox.Text = "0"
             End If
         ElseIf Not IsNumeric(IPtxtbox.Text) Then
-            If BigMessageBox.Show("A section of the IP address is not Numeric. Continue?", "Warning...", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) <> Windows.Forms.DialogResult.Yes Then
+            If BigMessageBox.Show("A section of the IP address is not Numeric. Continue?", "Warning...", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1) <> System.Windows.Forms.DialogResult.Yes Then
                 IPtxtbox.Select()
                 Result = False
             Else

@@ -53,7 +53,7 @@ Public Class frmTestProfile
     ''' Regular but valve test cycles for CanBus. ValidateData and the stop-on handler switch on
     ''' these indexes, so reordering a list changes their meaning.
     ''' </summary>
-    Private StopTestOn_RegOpt() As String = {"Maximum Time", "Environmental Cycles", "Valve Test Cycles"}
+    Private StopTestOn_RegOpt() As String = {"Maximum Time", "Environment Cycles", "Valve Test Cycles"}
     Private StopTestOn_CanOpt() As String = {"Maximum Time", "Valve Test Cycles"}
 
 #End Region
@@ -399,6 +399,9 @@ Public Class frmTestProfile
                 btnSaveProfile.Enabled = True
 
                 lblProfileName.Text = input
+                ' With no profile yet there is no row for the field handlers to write into, so a
+                ' placeholder row is added; AddNewProfileMaster clears it before adding the new row.
+                If rwSelected Is Nothing Then rwSelected = dsSolvenex.ProfileMaster.AddProfileMasterRow(input.Trim, Now, "", 1, 1, 1, "", Now, "Minutes", 1, "Incomplete", 1, "Minutes", "Maximum Time", "Regular")
                 Call ClearFields()
 
                 DBAction = DataBaseAction.Insert
@@ -1022,7 +1025,7 @@ Public Class frmTestProfile
 
                         nudValveTestCount.Value = -1
                         nudValveTestCount.Enabled = False
-                    Case 2                  'Stop On Valve Test Cycles
+                    Case 1                  'Stop On Valve Test Cycles
                         nudMaxMinutes.Value = -1
                         nudMaxMinutes.Enabled = False
                         cboMaxTimeUOM.Enabled = False

@@ -38,7 +38,7 @@ Partial Public Class frmValveTestDef
             'Remove Tabs that are not being used    
             Dim lTab As TabPage
             Dim lValveNbr As Integer
-            For Each lTab In tcValves.TabPages
+            For Each lTab In New ArrayList(tcValves.TabPages)
                 ' Characters 7 and 8 of the tab name hold a two-digit, zero-based valve number.
                 ' Every tab name must keep that layout, or CInt throws and the Catch below reports
                 ' it.
@@ -308,7 +308,7 @@ Partial Public Class frmValveTestDef
             Next
 
             Dim pnlCurrent As Panel = Nothing
-            For lCount As Integer = 1 To mValveCount - 1
+            For lCount As Integer = 1 To mValveCount
                 ' Panels without a stored row have their inputs disabled until a test type is
                 ' chosen.
                 EnableControls(GetPanel(lCount - 1), ValveRecs(lCount - 1))

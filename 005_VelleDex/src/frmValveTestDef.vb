@@ -40,15 +40,13 @@ Partial Public Class frmValveTestDef
     Friend WithEvents lblValveGroup10 As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' The typed dataset is declared but not created here, so it is Nothing until it is
-    ''' instantiated. Any table reached through it before then fails.
+    ''' The typed dataset is created with the form; Load fills its ProfileValveTestDtl table.
     ''' </summary>
-    Private dsSolvenex As dsSolvenexEnvironmentTest
+    Private dsSolvenex As New dsSolvenexEnvironmentTest
     ''' <summary>
-    ''' The adapter is declared here but not created, so it is Nothing until some code constructs
-    ''' it, and any call made on it before then fails.
+    ''' The adapter is created with the form; Load sets its connection string before the first fill.
     ''' </summary>
-    Private taProfileValveTest As dsSolvenexEnvironmentTestTableAdapters.ProfileValveTestDtlTableAdapter
+    Private taProfileValveTest As New dsSolvenexEnvironmentTestTableAdapters.ProfileValveTestDtlTableAdapter
     ''' <summary>
     ''' Only one detail row is referenced at a time, and the reference is Nothing until a row is
     ''' assigned to it.
@@ -65,9 +63,9 @@ Partial Public Class frmValveTestDef
     ''' </summary>
     Private mProfileMstrKey As Integer
     ''' <summary>
-    ''' This array is declared without a size and stays Nothing until it is dimensioned. Indexing it
-    ''' before a ReDim throws a NullReferenceException; it does not return False.
+    ''' One flag per valve tab (0 to 9), indexed by the zero-based valve number; True means the
+    ''' valve already has a stored row.
     ''' </summary>
-    Private ValveRecs() As Boolean
+    Private ValveRecs(9) As Boolean
 
 End Class

@@ -234,7 +234,7 @@ Public Class frmViewResults
                                      " Detail Records and 1 Master Record." & vbCrLf & vbCrLf & _
                                      "Click 'CANCEL' to abort this operation.", "Delete Records?", _
                                      MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
-                If dr = Windows.Forms.DialogResult.Cancel Then
+                If dr = System.Windows.Forms.DialogResult.Cancel Then
                     Exit Sub
                 End If
                 'Remove all the detail records first to comply with FOREIGN KEY constraint

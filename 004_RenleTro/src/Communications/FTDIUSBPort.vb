@@ -2,7 +2,7 @@ Imports RenleTro.Communications
 Imports RenleTro.Utility
 Imports RenleTro.Logger
 
-Namespace Communications
+Namespace FTDI
 ''' <summary>
 ''' Wraps one FTDI D2XX handle. While it is open, a dedicated thread waits on the driver's RxChar
 ''' notification and raises DataReceived with the queued byte count. Subscribers read the bytes
@@ -31,7 +31,7 @@ Public Class FTDIUSBPort
     ''' Set by the driver when characters arrive. Auto-reset means each successful wait consumes one
     ''' signal.
     ''' </summary>
-    Private mRxCharsReceivedEvent As Threading.AutoResetEvent
+    Private mRxCharsReceivedEvent As System.Threading.AutoResetEvent
 
 
 #Region " Class Properties "
@@ -185,6 +185,27 @@ Public Class FTDIUSBPort
 
     End Function
 
+    ''' <summary>
+    ''' Like FindByID, but matches the device description (e.g. "USB Pressure").
+    ''' </summary>
+    Public Shared Function FindByDescription(ByVal Description As String, ByRef Device As FTDI.DeviceInfo) As Boolean
+
+        Dim DeviceList As New List(Of FTDI.DeviceInfo)
+
+        Device = Nothing
+        If (GetDeviceList(DeviceList) AndAlso DeviceList.Count > 0) Then
+            For Each tmpDevice As FTDI.DeviceInfo In DeviceList
+                If (tmpDevice.Description = Description) Then
+                    Device = tmpDevice
+                    Exit For
+                End If
+            Next
+        End If
+
+        Return Not Device Is Nothing
+
+    End Function
+
 #End Region
 
     ''' <summary>
@@ -194,13 +215,13 @@ Public Class FTDIUSBPort
         mFTDIStatus = mFTDI.OpenByLocation(Location)
         mConnectionStatus = mFTDI.IsOpen
         If (mConnectionStatus) Then
-            mRxCharsReceivedEvent = New Threading.AutoResetEvent(False)
+            mRxCharsReceivedEvent = New System.Threading.AutoResetEvent(False)
             ' Notification is registered before the thread starts, so its first wait already
             ' covers incoming characters.
             mFTDI.SetEventNotification(FTDI.Event_Notifications.RxChar, mRxCharsReceivedEvent)
             ' The thread is not marked IsBackground, so it keeps the process running until
             ' Disconnect aborts it.
-            mPollThread = New Threading.Thread(AddressOf RxBytesPoll)
+            mPollThread = New System.Threading.Thread(AddressOf RxBytesPoll)
             mPollThread.Name = "USB Rx Poll"
             mPollThread.Start()
         End If
@@ -213,9 +234,9 @@ Public Class FTDIUSBPort
         mFTDIStatus = mFTDI.OpenBySerialNumber(SerialNumber)
         mConnectionStatus = (mFTDIStatus = FTDI.StatusCode.OK)
         If (mConnectionStatus) Then
-            mRxCharsReceivedEvent = New Threading.AutoResetEvent(False)
+            mRxCharsReceivedEvent = New System.Threading.AutoResetEvent(False)
             mFTDI.SetEventNotification(FTDI.Event_Notifications.RxChar, mRxCharsReceivedEvent)
-            mPollThread = New Threading.Thread(AddressOf RxBytesPoll)
+            mPollThread = New System.Threading.Thread(AddressOf RxBytesPoll)
             mPollThread.Name = "USB Rx Poll"
             mPollThread.Start()
         End If
@@ -232,9 +253,9 @@ Public Class FTDIUSBPort
         mFTDI = FTDIDevice
         mConnectionStatus = mFTDI.IsOpen
         If (mConnectionStatus) Then
-            mRxCharsReceivedEvent = New Threading.AutoResetEvent(False)
+            mRxCharsReceivedEvent = New System.Threading.AutoResetEvent(False)
             mFTDI.SetEventNotification(FTDI.Event_Notifications.RxChar, mRxCharsReceivedEvent)
-            mPollThread = New Threading.Thread(AddressOf RxBytesPoll)
+            mPollThread = New System.Threading.Thread(AddressOf RxBytesPoll)
             mPollThread.Name = "USB Rx Poll"
             mPollThread.Start()
         End If
@@ -249,6 +270,13 @@ Public Class FTDIUSBPort
             mPollThread.Abort()
         End If
         mFTDI.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Stops the poll thread and releases the driver handle, as Disconnect does.
+    ''' </summary>
+    Public Sub Dispose()
+        Disconnect()
     End Sub
 
 #Region " Serial Port Routines "
