@@ -26,26 +26,34 @@ Namespace Windows.Forms
                 Dialog.TopMost = (Options And (MessageBoxOptions.DefaultDesktopOnly Or MessageBoxOptions.ServiceNotification)) <> 0
                 If (Options And MessageBoxOptions.RtlReading) <> 0 Then Dialog.RightToLeft = RightToLeft.Yes
 
-                Dim Layout As New TableLayoutPanel With {.AutoSize = True, .ColumnCount = 2, .RowCount = 2, .Location = New Point(12, 12)}
+                Dim Left As Integer = 12
+                Dim Bottom As Integer = 12
                 Dim SysIcon As Icon = IconFor(Icon)
                 If SysIcon IsNot Nothing Then
-                    Layout.Controls.Add(New PictureBox With {.Image = SysIcon.ToBitmap(), .SizeMode = PictureBoxSizeMode.AutoSize, .Margin = New Padding(6)}, 0, 0)
+                    Dim Picture As New PictureBox With {.Image = SysIcon.ToBitmap(), .SizeMode = PictureBoxSizeMode.AutoSize, .Location = New Point(12, 12)}
+                    Dialog.Controls.Add(Picture)
+                    Left = Picture.Right + 12
+                    Bottom = Picture.Bottom
                 End If
-                Dim Message As New Label With {.Text = Text, .AutoSize = True, .MaximumSize = New Size(700, 0), .Margin = New Padding(6)}
+                Dim Message As New Label With {.Text = Text, .AutoSize = True, .MaximumSize = New Size(700, 0), .Location = New Point(Left, 12)}
                 If (Options And MessageBoxOptions.RightAlign) <> 0 Then Message.TextAlign = ContentAlignment.TopRight
-                Layout.Controls.Add(Message, 1, 0)
+                Dialog.Controls.Add(Message)
+                Message.Size = Message.PreferredSize
+                Bottom = Math.Max(Bottom, Message.Bottom) + 16
 
-                Dim ButtonRow As New FlowLayoutPanel With {.AutoSize = True, .WrapContents = False, .Anchor = AnchorStyles.Right}
                 Dim Results() As DialogResult = ResultsFor(Buttons)
                 Dim Created As New List(Of Button)
+                Dim ButtonSize As New Size(120, Dialog.Font.Height + 16)
+                Dim RowWidth As Integer = Results.Length * (ButtonSize.Width + 8) - 8
+                Dim Width As Integer = Math.Max(Message.Right, 12 + RowWidth) + 12
+                Dim X As Integer = Width - 12 - RowWidth
                 For Each Result As DialogResult In Results
-                    Created.Add(New Button With {.Text = Result.ToString(), .DialogResult = Result, .AutoSize = True, .MinimumSize = New Size(100, 0)})
-                    ButtonRow.Controls.Add(Created(Created.Count - 1))
+                    Dim Btn As New Button With {.Text = Result.ToString(), .DialogResult = Result, .Size = ButtonSize, .Location = New Point(X, Bottom)}
+                    Dialog.Controls.Add(Btn)
+                    Created.Add(Btn)
+                    X += ButtonSize.Width + 8
                 Next
-                Layout.Controls.Add(ButtonRow, 0, 1)
-                Layout.SetColumnSpan(ButtonRow, 2)
-                Dialog.Controls.Add(Layout)
-                Dialog.ClientSize = New Size(Layout.PreferredSize.Width + 24, Layout.PreferredSize.Height + 24)
+                Dialog.ClientSize = New Size(Width, Bottom + ButtonSize.Height + 12)
 
                 Dim DefaultIndex As Integer = Math.Min(Created.Count - 1, CInt(DefaultButton) \ &H100)
                 Dialog.AcceptButton = Created(DefaultIndex)
