@@ -33,10 +33,14 @@ Public Class TdsConnection
             Dim msg As TdsMessage = TdsSession.ReadMessage(plain)
             If msg Is Nothing OrElse msg.Type <> &H12 Then Return
             Dim mars As Boolean = PreLogin(plain, msg.Data)
+            Dim s As New TdsSession(Me, plain)
             If mars Then
+                ' The client logs in on the bare connection and starts SMP after the login.
+                msg = TdsSession.ReadMessage(plain)
+                If msg Is Nothing Then Return
+                s.Handle(msg)
                 RunSmp()
             Else
-                Dim s As New TdsSession(Me, plain)
                 s.Run()
             End If
         Catch ex As IOException
@@ -275,21 +279,28 @@ Friend Class TdsSession
             Do
                 Dim msg As TdsMessage = ReadMessage(mCh)
                 If msg Is Nothing Then Exit Do
-                Dim tb As New TokenBuffer
-                Select Case msg.Type
-                    Case &H10 : Login(msg.Data, tb)
-                    Case &H1 : SqlBatch(msg.Data, tb)
-                    Case &H3 : Rpc(msg.Data, tb)
-                    Case &H6 : tb.Done(&HFD, &H20, 0, 0)   ' attention: the request has already been answered
-                    Case Else
-                        tb.ErrorToken(50000, "Unsupported TDS message type " & msg.Type)
-                        tb.Done(&HFD, &H2, 0, 0)
-                End Select
-                WriteMessage(mCh, &H4, tb.ToArray(), mConn.PacketSize)
+                Handle(msg)
             Loop
         Catch ex As IOException
         Catch ex As ObjectDisposedException
+        Catch ex As Exception
+            Console.Error.WriteLine("session error: " & ex.ToString())
         End Try
+    End Sub
+
+    ''' <summary>Answers one request message.</summary>
+    Public Sub Handle(msg As TdsMessage)
+        Dim tb As New TokenBuffer
+        Select Case msg.Type
+            Case &H10 : Login(msg.Data, tb)
+            Case &H1 : SqlBatch(msg.Data, tb)
+            Case &H3 : Rpc(msg.Data, tb)
+            Case &H6 : tb.Done(&HFD, &H20, 0, 0)   ' attention: the request has already been answered
+            Case Else
+                tb.ErrorToken(50000, "Unsupported TDS message type " & msg.Type)
+                tb.Done(&HFD, &H2, 0, 0)
+        End Select
+        WriteMessage(mCh, &H4, tb.ToArray(), mConn.PacketSize)
     End Sub
 
     Public Shared Function ReadMessage(ch As Channel) As TdsMessage
@@ -392,17 +403,22 @@ Friend Class TdsSession
         Dim names As New List(Of String)
         Dim isOut As New List(Of Boolean)
         Dim values As New List(Of Object)
-        While rd.Pos < data.Length AndAlso data(rd.Pos) < &H80
-            names.Add(rd.BVarChar())
-            isOut.Add((rd.U8() And 1) <> 0)
-            values.Add(rd.TypeAndValue())
-        End While
-
         Dim results As New List(Of StmtResult)
         Dim outputs As List(Of ProcOutput) = Nothing
         Dim err As Exception = Nothing
+        Try
+            While rd.Pos < data.Length AndAlso data(rd.Pos) < &H80
+                names.Add(rd.BVarChar())
+                isOut.Add((rd.U8() And 1) <> 0)
+                values.Add(rd.TypeAndValue())
+            End While
+        Catch ex As SqlError
+            err = ex
+        End Try
+
         SyncLock mConn.Db
             Try
+                If err IsNot Nothing Then Throw err
                 If procName.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) Then
                     ' @stmt, @params (the declarations), then the parameters themselves
                     Dim args As New Dictionary(Of String, Object)
@@ -750,6 +766,14 @@ Friend Class TdsReader
                 Dim raw As Byte() = If(maxLen = &HFFFF, Plp(), ShortValue())
                 If raw Is Nothing Then Return DBNull.Value
                 If t = &HE7 OrElse t = &HEF Then Return Encoding.Unicode.GetString(raw)
+                Return Encoding.GetEncoding(1252).GetString(raw)
+            Case &H63, &H23  ' NTEXT, TEXT (sp_executesql sends a @stmt over 4000 characters as ntext)
+                Pos += 4 + 5   ' max length, collation
+                Dim n As Integer = BitConverter.ToInt32(b, Pos)
+                Pos += 4
+                If n = -1 Then Return DBNull.Value
+                Dim raw As Byte() = Bytes(n)
+                If t = &H63 Then Return Encoding.Unicode.GetString(raw)
                 Return Encoding.GetEncoding(1252).GetString(raw)
             Case Else
                 Throw New SqlError(50000, "Unsupported parameter type 0x" & t.ToString("X2"))
