@@ -473,7 +473,7 @@ Public Class frmProfileDetails
         ' With no rows this returns 0, so the first instruction added gets step 1.
         If dsSolvenex2.ProfileDetail.Rows.Count > 0 Then
             For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex2.ProfileDetail
-                If rw._Step > mvarStep Then
+                If rw.RowState <> DataRowState.Deleted AndAlso rw._Step > mvarStep Then
                     mvarStep = rw._Step
                 End If
             Next
@@ -555,6 +555,8 @@ Public Class frmProfileDetails
         Dim mvarStep As Integer
         Try
             mvarStep = 0
+            ' A Turn step has no source chosen in advance; stop before any step is renumbered.
+            If cboAction.SelectedIndex > 0 AndAlso cboSource.SelectedItem Is Nothing Then MsgBox("Select a Source.", MsgBoxStyle.Exclamation, Text) : Return
             With rwNewProfileDetail
                 If DBAction = DataBaseAction.Update Then
                     ' A lower number moves the step earlier in the list and a higher number moves
@@ -841,7 +843,7 @@ Public Class frmProfileDetails
                 For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex2.ProfileDetail
                     ' The new row is still detached here, so only existing rows shift. Inserting
                     ' at 2 into steps 1 to 3 gives 1, 3, 4, and the new row then takes 2.
-                    If pNewValue <= rw._Step Then
+                    If rw.RowState <> DataRowState.Deleted AndAlso pNewValue <= rw._Step Then
                         rw._Step += 1
                         rw.EndEdit()
                     End If
@@ -862,7 +864,7 @@ Public Class frmProfileDetails
                 For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex2.ProfileDetail
                     ' Only rows in the range new value up to but not including old value move down
                     ' the list by one. The edited row sits at the old value and is not counted.
-                    If pNewValue <= rw._Step And pOldValue > rw._Step Then
+                    If rw.RowState <> DataRowState.Deleted AndAlso (pNewValue <= rw._Step And pOldValue > rw._Step) Then
                         rw._Step += 1
                     End If
                 Next
@@ -871,7 +873,7 @@ Public Class frmProfileDetails
                 For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex2.ProfileDetail
                     ' Only rows above the old value and up to the new value move up the list by
                     ' one, which closes the gap the edited row leaves.
-                    If pOldValue < rw._Step And pNewValue >= rw._Step Then
+                    If rw.RowState <> DataRowState.Deleted AndAlso (pOldValue < rw._Step And pNewValue >= rw._Step) Then
                         rw._Step -= 1
                     End If
                 Next
@@ -906,12 +908,15 @@ Public Class frmProfileDetails
                 rwNewProfileDetail = Nothing
                 intProfileDtlKey = CInt(dgvProfileDtls.SelectedRows(0).Cells("ProfileDtlKeyDataGridViewTextBoxColumn").Value)
                 For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex2.ProfileDetail
-                    If intProfileDtlKey = rw.ProfileDtlKey Then
+                    ' Rows deleted earlier cannot be read, and deleting an unsaved row removes it
+                    ' from the table, so the loop stops at the match.
+                    If rw.RowState <> DataRowState.Deleted AndAlso intProfileDtlKey = rw.ProfileDtlKey Then
                         ' The step is kept before Delete, because the row's value can no longer be
                         ' read once it is marked deleted.
                         intSelectedStep = rw._Step
                         rw.Delete()
                         rw.EndEdit()
+                        Exit For
                     End If
                 Next
                 ' This closes the gap left by the deleted step right away, before the list is

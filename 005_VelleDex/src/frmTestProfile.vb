@@ -269,11 +269,12 @@ Public Class frmTestProfile
                 Next
             End If
 
+            ' The stop-on list must be the one for this row's valve type before it is matched.
+            LoadStopOnComboData()
             If rwSelected IsNot Nothing AndAlso rwSelected.IsStopTestOnNull = False Then
                 Dim i As Integer = 0
 
-                ' Matches against whatever list LoadStopOnComboData last loaded, so the stored
-                ' text must equal one of those item strings exactly.
+                ' The stored text must equal one of the item strings exactly.
                 For Each o As Object In cboStopTestOn.Items
                     If rwSelected.StopTestOn = o.ToString Then
                         cboStopTestOn.SelectedIndex = i
