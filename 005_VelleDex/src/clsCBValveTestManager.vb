@@ -578,6 +578,7 @@ Public Class clsCBValveTestManager
                     NewAddr = ValveAddr.Substring(3, 2)
                     Cmnd = String.Format("ASSIGN_VALVE_ADDRESS_{0}_{1}", OldAddress, NewAddr)
                     Cmnd = Cmnd.Replace(vbCr, "")
+                    mCurrentCmd = Cmnd
 
                     Send_Canbus_Command(Cmnd)
 

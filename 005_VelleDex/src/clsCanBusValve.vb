@@ -659,7 +659,7 @@ Public Class clsCanBusValve
             mRwDtlRslt.ResultMstrKey = mResultMstrKey
             mRwDtlRslt.ProfileStep = mCurrentCmd.mStep
             mRwDtlRslt.ValveID = ValveID
-            mRwDtlRslt.ValveTestResult = TestResult.Passed    ' we getting back a response from valve so must mean test passed
+            mRwDtlRslt.ValveTestResult = enRsl
             mRwDtlRslt.RecordType = "CB Log Cmd Result"
             ' The time is stored as seconds with a fraction, so 2500 ms gives 2.5.
             mRwDtlRslt.ValveResponseTime = ts.TotalMilliseconds / 1000   '       ValveResponseTime = millionseconds  divide by 1000 milliseconds = 1 second

@@ -764,9 +764,9 @@ Public Class clsEnvironmentManager
     ''' </summary>
     Private Sub EndStep()
         Try
-            If HeatIsOn Then RaiseEvent HeatOnOff(mHeatOutputPin, False)
-            If MistIsOn Then RaiseEvent MistOnOff(mMistOutputPin, False)
-            If mCoolIsEnabled = True And CoolIsOn Then RaiseEvent CoolOnOff(mCoolOutputPin, False)
+            If HeatIsOn Then RaiseEvent HeatOnOff(mHeatOutputPin, False) : HeatIsOn = False
+            If MistIsOn Then RaiseEvent MistOnOff(mMistOutputPin, False) : MistIsOn = False
+            If mCoolIsEnabled = True And CoolIsOn Then RaiseEvent CoolOnOff(mCoolOutputPin, False) : CoolIsOn = False
 
 
             If CurStep._Step < mProfileDtl_LastStep Then

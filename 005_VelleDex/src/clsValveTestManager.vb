@@ -379,8 +379,9 @@ Public Class clsValveTestManager : Inherits ThreadManager
             End Try
         Loop Until Shutdown
 
-        ' Reached only after ShutdownEvent has been seen.
-        SetState(CtrlState.Stopped)
+        ' Reached only after ShutdownEvent has been seen. Complete stays, so frmMain still sees a
+        ' finished test when it handles ValveTestComplete after this thread has ended.
+        If mCurrentState <> CtrlState.Complete Then SetState(CtrlState.Stopped)
 
     End Sub
 
@@ -474,7 +475,7 @@ Public Class clsValveTestManager : Inherits ThreadManager
                     For Each vt As clsValveTest In ValveList
                         For Each vlv As clsValve In vt.ValvesInGroup
                             If vlv.CycleStatus = clsValveTest.CycleStat.Open Then
-                                RaiseEvent CycleValve(vlv.ValveNbr, False)
+                                RaiseEvent CycleValve(vlv.ControlPin, False)
                                 If (vlv.ValveTestPhase = TestSequence.Testing) Then
                                     vlv.TestResult = clsValveTest.TestResult.Incomplete
                                 End If
@@ -485,9 +486,10 @@ Public Class clsValveTestManager : Inherits ThreadManager
                         Next
                     Next
 
+                    ' Complete is set first: frmMain reads State when it handles the event.
+                    SetState(CtrlState.Complete)
                     RaiseEvent ValveTestComplete()
 
-                    SetState(CtrlState.Complete)
                     Shutdown()
 
                 Case CtrlEventId.Shutdown

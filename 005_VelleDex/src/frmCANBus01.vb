@@ -122,7 +122,7 @@ Public Class frmCANBus01
 
 
     ''' <summary>
-    ''' This shuts down a running manager, waits 2 seconds on the UI thread and builds a fresh one.
+    ''' This shuts down a running manager, waits 2 seconds on the UI thread and builds and starts a fresh one.
     ''' Handlers for the shared class events stay attached across the swap, because they are
     ''' registered on the class rather than the instance.
     ''' </summary>
@@ -142,6 +142,8 @@ Public Class frmCANBus01
             mCBValveTestMgr = New clsCBValveTestManager
             mCBValveTestMgr.ProfileMaster_Row = rwProfileMaster
             mCBValveTestMgr.CanProfileDtl = mtblCanProfileDtl
+            AddHandler mCBValveTestMgr.StatusChange, AddressOf mCBValveTestMgr_StatusChange
+            mCBValveTestMgr.Start()
 
 
         Catch ex As Exception

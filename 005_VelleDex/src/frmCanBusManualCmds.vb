@@ -231,7 +231,7 @@ Public Class frmCanBusManualCmds
             Return
         End If
         ' Builds the command from the stored template. "XX" becomes the valve address, "Z" the
-        ' direction digit and "YYY" the degrees. For example, 45 degrees becomes "045".
+        ' direction digit and "YYY" the degrees (jog steps for other commands). For example, 45 degrees becomes "045".
         Dim CmdToIssue As String = rwCanBusCommands.Command.Replace("XX", mValveAddress)
         If rwCanBusCommands.Command.Contains("Z") Then
             ' Clockwise gives 0 and Counter Clockwise gives 1. Any other text, such as no
@@ -250,8 +250,12 @@ Public Class frmCanBusManualCmds
             ' never needs more.
             CmdToIssue = CmdToIssue.Replace("YYY", nudDegrees.Value.ToString("000"))
         Else
-            CmdToIssue = CmdToIssue.Replace("YYY", nudDegrees.Value.ToString("000"))
+            CmdToIssue = CmdToIssue.Replace("YYY", nudJogSteps.Value.ToString("000"))
         End If
+        ' The manager reads a reply against the valve's last sent command.
+        For Each CBValve As clsCanBusValve In mCBValveTestMgr.ValveList
+            If CBValve.ValveID = mValveAddress Then CBValve.mCommandSent = CmdToIssue
+        Next
         clsCBValveTestManager.SendCmd(CmdToIssue)
     End Sub
 End Class

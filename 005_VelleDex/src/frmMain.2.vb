@@ -271,6 +271,9 @@ Partial Public Class frmMain
 
     End Sub
     Private Sub GetAllProfiles()
+        ' The fill makes the bound combo pick row 0 by itself (a CanBus row opens frmCANBus01), so
+        ' the selection handler is off until the list is reset.
+        RemoveHandler cboSelectTest.SelectedIndexChanged, AddressOf cboSelectTest_SelectedIndexChanged
         Try
             ' Clearing detaches the selected row, which the environment manager may share, so
             ' both are pointed at the reloaded row with the same key.
@@ -287,6 +290,7 @@ Partial Public Class frmMain
         Catch ex As Exception
             AppLogger.LogMsgUncond(LogLevel.FatalError, "Error in frmMain.GetAllProfiles:  Error={0}", ex.ToString)
         End Try
+        AddHandler cboSelectTest.SelectedIndexChanged, AddressOf cboSelectTest_SelectedIndexChanged
 
     End Sub
 

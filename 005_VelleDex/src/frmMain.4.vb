@@ -98,6 +98,8 @@ Partial Public Class frmMain
                 rwResultMstr = frm.rwResultMstr
                 mEnvironmentMgr.rwResultMaster = rwResultMstr
                 mEnvironmentMgr.Start()
+                ' Scans stop whenever a test's environment manager stops, so each start resumes them.
+                mOmegaDAQ.BeginTCScans()
                 mEnvironmentMgr.CurrentTemp = Globals.gCurrentTemperature
                 mEnvironmentMgr.CurrentHumidity = Globals.gCurrentHumidity
                 StartTestTime = Now
