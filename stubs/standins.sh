@@ -40,7 +40,7 @@ standins_start() {
 }
 
 standins_stop() {
-    [ -f "$RUN/pids" ] && xargs -r kill < "$RUN/pids" 2>/dev/null
+    [ -f "$RUN/pids" ] && xargs -r kill < "$RUN/pids" 2>/dev/null || true
     rm -f "$RUN/pids" /dev/ttyUSB90
     return 0
 }
