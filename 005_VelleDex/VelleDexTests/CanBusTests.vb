@@ -11,13 +11,19 @@ Imports VelleDex.dsSolvenexEnvironmentTestTableAdapters
 ''' Tests that open the CAN port must run under flock /tmp/h/gui.lock.
 ''' </summary>
 Public Class CanBusTests
+    Implements IDisposable
 
     Private Shared ReadOnly CS As String = Global.VelleDex.My.Settings.SettingsConnectionString
+    Private ReadOnly mComPort As String = Global.VelleDex.My.Settings.SerialComPort
 
-    Shared Sub New()
-        ' The program opens "com9" in its working folder run/; the runner works in the test's bin
-        ' folder, so the setting names run/com9 itself.
+    Public Sub New()
+        ' The program opens "com9" in its working folder run/; the runner may work elsewhere, so
+        ' while a test of this class runs the setting names run/com9 itself.
         Global.VelleDex.My.Settings.SerialComPort = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(CanBusTests).Assembly.Location), "../../../../../run/com9"))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Global.VelleDex.My.Settings.SerialComPort = mComPort
     End Sub
 
     Private Shared Function Tag() As String
@@ -288,10 +294,8 @@ Public Class CanBusTests
             Assert.True(WaitFor(Function() frm.lvCANBusValves.Items(0).SubItems(2).Text = "1"))
             Assert.Equal("Stop Test", frm.btnStartTest.Text)
             Click(frm, "btnStartTest_Click")
-            Assert.True(WaitFor(Function() frm.lblCANBusStatusValu.Text = "Cancelled"))
-            For Each it As ListViewItem In frm.lvCANBusValves.Items
-                Assert.Equal("Success-Test Cancelled", it.SubItems(3).Text)
-            Next
+            Assert.True(WaitFor(Function() frm.lblCANBusStatusValu.Text = "Cancelled" AndAlso
+                                    frm.lvCANBusValves.Items.Cast(Of ListViewItem)().All(Function(it) it.SubItems(3).Text = "Success-Test Cancelled")))
         Finally
             CloseCanForm(frm)
         End Try
