@@ -175,6 +175,53 @@ Public Class ProfileResultSetupTests
     End Sub
 
     <Fact>
+    Public Sub ValveTestDef_SaveStoresTheScreen_EmptyComboRefused_ReopenShowsIt()
+        Dim prof = NewProfile(3)
+        Dim setup As Action(Of frmValveTestDef) = Sub(d)
+                                                      d.TestValveCount = 3
+                                                      d.ProfileMstrKey = prof.ProfileKey
+                                                  End Sub
+        Dim f = Shown(setup)
+        Try
+            Assert.Equal(3, f.tcValves.TabPages.Count)
+            f.cboVerTest01.SelectedItem = "Open" : f.nudTimeOut01.Value = 3
+            f.nudOpenFor01.Value = 2 : f.cboOpenFor01.SelectedItem = "Seconds"
+            f.nudCloseFor01.Value = 4 : f.cboCloseFor01.SelectedItem = "Minutes"
+            f.nudRepeatFor01.Value = 3 : f.cboRepeatFor01.SelectedItem = "Times"
+            f.nudControl01.Value = 4 : f.nudFeedBack01.Value = 5 : f.nudValveGroup01.Value = 1
+            f.cboVerTest02.SelectedItem = "Close"
+            Dim boxes = AnswerDialogs()
+            Run(f, "Save_Click")
+            Assert.Single(boxes)                               ' valve 2's empty unit combo is refused
+            Assert.Equal("0 Records updated.", f.tssMessage.Text)
+            f.cboOpenFor02.SelectedItem = "Seconds" : f.cboCloseFor02.SelectedItem = "Seconds" : f.cboRepeatFor02.SelectedItem = "Hours"
+            Run(f, "Save_Click")
+            Assert.Equal("2 Records updated.", f.tssMessage.Text)
+        Finally
+            f.Close()
+        End Try
+
+        Dim ta As New ProfileValveTestDtlTableAdapter()
+        ta.Connection.ConnectionString = CS
+        Dim dt As New dsSolvenexEnvironmentTest.ProfileValveTestDtlDataTable()
+        ta.FillByProfileKey(dt, prof.ProfileKey)
+        Assert.Equal({0, 1}, dt.Select(Function(r) r.ValveNbr).OrderBy(Function(n) n).ToArray())
+        Dim v0 = dt.Single(Function(r) r.ValveNbr = 0)
+        Assert.Equal({"Open", "Seconds", "Minutes", "Times"}, {v0.VerificationType, v0.OpenValveIncrement, v0.CloseValveIncrement, v0.RepeatIncrement})
+        Assert.Equal({3, 2, 4, 3, 4, 5, 1}, {v0.TimeOut, v0.OpenValveValue, v0.CloseValveValue, v0.RepeatValue, v0.Controlpin, v0.FeedBackPin, v0.ValveGroup})
+
+        Dim g = Shown(setup)
+        Try
+            Assert.Equal("Open", g.cboVerTest01.Text)
+            Assert.Equal(4D, g.nudCloseFor01.Value)
+            Assert.Equal(5D, g.nudFeedBack01.Value)
+            Assert.Equal("Close", g.cboVerTest02.Text)
+        Finally
+            g.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ProfileDetails_AddResequenceDeleteSave_AndHelpOpens()
         Dim prof = NewProfile(0)
         Dim f = Shown(Of frmProfileDetails)(Sub(d) d.ProfileKey = prof.ProfileKey)
