@@ -166,6 +166,48 @@ Public Class RegularTestTests
     End Sub
 
     <Fact>
+    Public Sub EnvironmentManager_TestCompleteWhileStepsCompleteOnEntry_EndsWithOutputsOff()
+        ' Cooling disabled (App.config): at 85 F and 45 % both steps are satisfied on entry, so the
+        ' repeating profile queues StepComplete after StepComplete without pause.
+        Dim name = "H13-" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim taPM As New ProfileMasterTableAdapter() : taPM.Connection.ConnectionString = CS
+        Dim pm As New dsSolvenexEnvironmentTest.ProfileMasterDataTable()
+        pm.AddProfileMasterRow(name, Now, "h13", -1, -1, 0, "", Now, "Minutes", 60, "Incomplete", 3, "Minutes", "Valve Test Cycles", "Regular")
+        taPM.Update(pm)
+        pm.Clear() : taPM.Fill(pm)
+        Dim prof = pm.Single(Function(r) r.ProfileName = name)
+        Dim taPD As New ProfileDetailTableAdapter() : taPD.Connection.ConnectionString = CS
+        Dim pd As New dsSolvenexEnvironmentTest.ProfileDetailDataTable()
+        pd.AddProfileDetailRow(prof.ProfileKey, 1, "Adjust", "Heating", 75, 75, 0, "to 75", Now, "None", "", 0, 0, 0, "Seconds", "Seconds")
+        pd.AddProfileDetailRow(prof.ProfileKey, 2, "None", "", 0, 0, 0, "to 45 %", Now, "Adjust", "Misting", 45, 45, 0, "Seconds", "Seconds")
+        taPD.Update(pd)
+        Dim rm As New dsSolvenexEnvironmentTest.ResultMasterDataTable()
+        Dim rmRow = rm.AddResultMasterRow(name, prof.ProfileKey, name, Now, #1/1/1900#, Now, "")
+        Dim taRM As New ResultMasterTableAdapter() : taRM.Connection.ConnectionString = CS
+        taRM.Update(rm)
+
+        Dim outputs As New Concurrent.ConcurrentDictionary(Of String, Boolean)
+        Dim steps As Integer = 0
+        Dim em As New clsEnvironmentManager()
+        AddHandler em.HeatOnOff, Sub(pin, onOff) outputs("Heat") = onOff
+        AddHandler em.CoolOnOff, Sub(pin, onOff) outputs("Cool") = onOff
+        AddHandler em.MistOnOff, Sub(pin, onOff) outputs("Mist") = onOff
+        AddHandler em.EnvironmentStepChange, Sub(r) Interlocked.Increment(steps)
+        em.rwProfileMstr = prof
+        em.GetEnvironmentDetlRows(prof.ProfileKey)
+        em.rwResultMaster = rmRow
+        em.CurrentTemp = 85
+        em.CurrentHumidity = 45
+        em.Start()
+        Assert.True(WaitFor(Function() steps > 6, 10000))
+        ' As frmMain does when the valve cycles are complete.
+        em.TestComplete()
+        Assert.True(WaitFor(Function() Not em.IsRunning, 10000))
+        Assert.All(outputs.Values, Sub(o) Assert.False(o))
+        Assert.Equal("Env-TestComplete", ResultRows(rmRow.ResultMstrKey).OrderBy(Function(r) r.ResultDtlKey).Last().RecordType)
+    End Sub
+
+    <Fact>
     Public Sub InputResult_InvertsOnlyForCloseVerification()
         Assert.Equal(0, Globals.InputResult(1, "CLOSE"))
         Assert.Equal(1, Globals.InputResult(0, "CLOSE"))

@@ -314,7 +314,7 @@ Public Class clsEnvironmentManager
                 If Not Initialized Then
                     InitEntry()
                 Else
-                    Do While Not mEventQueue.IsEmpty
+                    Do While Not mEventQueue.IsEmpty AndAlso Not ShutdownEvent.WaitOne(0, False)
                         ProcessEvent(mEventQueue.Dequeue())
                     Loop
 
@@ -511,8 +511,7 @@ Public Class clsEnvironmentManager
 
                     EndStep()
                 ' Outputs are switched off only when their flags say they are on. Setting
-                ' ShutdownEvent ends ThreadMain on its next pass; events already in the queue are
-                ' still handled in the current drain first.
+                ' ShutdownEvent ends the drain, so no event still in the queue is handled.
                 Case CtrlEventId.TestComplete
                     'Shutdown all heating, cooling, and mist
                     If MistIsOn Then RaiseEvent MistOnOff(mMistOutputPin, False)
