@@ -19,8 +19,13 @@ standins_start() {
     [ -f "$RUN/omega_daq_channels.txt" ] || printf '21.5 22.0 22.5 23.0 23.5 24.0 24.5 25.0\n' > "$RUN/omega_daq_channels.txt"
     export OMEGA_DAQ_CHANNELS="$RUN/omega_daq_channels.txt"
 
+    # Its one login is the user and password of the program's connection strings (App.config).
+    local cs
+    cs=$(grep -o 'User ID=[^<]*' "$ROOT/005_VelleDex/src/App.config" | head -1)
     mono "$ROOT/stubs/SqlServer/bin/Debug/net48/SqlServerStandIn.exe" $SQL_PORT "$dbdir" \
-        "$ROOT/005_VelleDex/sql/SolvenexEnvironmentTest.sql" > "$RUN/sqlserver.log" 2>&1 &
+        "$ROOT/005_VelleDex/sql/SolvenexEnvironmentTest.sql" "$(sed 's/^User ID=\([^;]*\).*/\1/' <<< "$cs")" \
+        "$(sed 's/.*;Password=\([^;]*\).*/\1/' <<< "$cs")" > "$RUN/sqlserver.log" 2>&1 &
+
     echo $! >> "$RUN/pids"
 
     # Watchport/H: the program finds it among the serial ports (/dev/ttyUSB*); the CAN adapter is

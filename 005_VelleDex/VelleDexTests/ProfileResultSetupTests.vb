@@ -401,7 +401,15 @@ Public Class ProfileResultSetupTests
             Assert.True((Now - t0).TotalSeconds < 30)
             Assert.Contains("Data Source=127.0.0.1,14330", s.SQLConnectionString)
 
+            ' A database the server doesn't hold refuses the login (error 4060).
             f.txtServerName.Text = "127.0.0.1,14330"
+            f.txtDatabaseName.Text = "NoSuchDb"
+            boxes = AnswerDialogs()
+            Run(f, "btnSQLTest_Click_1")
+            Assert.Equal("SQL Exception", boxes.Single())
+            Assert.DoesNotContain("NoSuchDb", s.SQLConnectionString)
+
+            f.txtDatabaseName.Text = "SolvenexEnvironmentTest"
             f.nudHeatPin.Value = If(oldHeat = 3, 4, 3)
             f.cboLogLevel.SelectedItem = "WARNING"
             Run(f, "btnOK_Click")

@@ -1,6 +1,7 @@
 ' Stand-in for Microsoft SQL Server, the database server that VelleDex reaches through System.Data.SqlClient.
-' It speaks TDS on 127.0.0.1 (Tds.vb) and keeps each database in a SQLite file (SqlTranslator.vb).
-' Usage: mono SqlServerStandIn.exe <port> <dataDir> <schema.sql>
+' It speaks TDS on 127.0.0.1 (Tds.vb) and keeps its database in a SQLite file (SqlTranslator.vb). It serves the one
+' database its schema script defines, named as the script's file, and takes one login: <user> with <password>.
+' Usage: mono SqlServerStandIn.exe <port> <dataDir> <schema.sql> <user> <password>
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
@@ -9,8 +10,8 @@ Imports System.Threading
 Module Program
 
     Function Main(args As String()) As Integer
-        If args.Length < 3 Then
-            Console.Error.WriteLine("usage: mono SqlServerStandIn.exe <port> <dataDir> <schema.sql>")
+        If args.Length < 5 Then
+            Console.Error.WriteLine("usage: mono SqlServerStandIn.exe <port> <dataDir> <schema.sql> <user> <password>")
             Return 2
         End If
         Dim port As Integer = Integer.Parse(args(0))
@@ -24,7 +25,7 @@ Module Program
         Do
             Dim client As TcpClient = listener.AcceptTcpClient()
             client.NoDelay = True
-            Dim conn As New TdsConnection(client, dataDir, schemaPath)
+            Dim conn As New TdsConnection(client, dataDir, schemaPath, args(3), args(4))
             Dim t As New Thread(AddressOf conn.Run)
             t.IsBackground = True
             t.Start()

@@ -1,5 +1,5 @@
 ' Stand-in for Microsoft SQL Server's network side: TDS 7.4 over TCP as Mono's System.Data.SqlClient (managed SNI)
-' speaks it. Pre-login without encryption, login of any user, SQL batches, RPC of sp_executesql and of stored
+' speaks it. Pre-login without encryption, SQL login, SQL batches, RPC of sp_executesql and of stored
 ' procedures (OUTPUT parameters), MARS (SMP framing), result sets, row counts and errors.
 Imports System.Collections.Concurrent
 Imports System.IO
@@ -16,15 +16,19 @@ Public Class TdsConnection
     Private ReadOnly mSessions As New Dictionary(Of Integer, SmpSession)
     Friend ReadOnly DataDir As String
     Friend ReadOnly SchemaPath As String
+    Friend ReadOnly User As String
+    Friend ReadOnly Password As String
     ''' <summary>The database chosen at login; the MARS sessions of the connection share it.</summary>
     Friend Db As Database
     Friend PacketSize As Integer = 4096
 
-    Public Sub New(client As TcpClient, dataDir As String, schemaPath As String)
+    Public Sub New(client As TcpClient, dataDir As String, schemaPath As String, user As String, password As String)
         mClient = client
         mStream = client.GetStream()
         Me.DataDir = dataDir
         Me.SchemaPath = schemaPath
+        Me.User = user
+        Me.Password = password
     End Sub
 
     Public Sub Run()
@@ -344,12 +348,34 @@ Friend Class TdsSession
         Loop
     End Sub
 
+    ''' <summary>
+    ''' The user and password must be the stand-in's login (else error 18456), and the database the one it serves,
+    ''' which is also the login's default database (else error 4060).
+    ''' </summary>
     Private Sub Login(data As Byte(), tb As TokenBuffer)
         Dim size As Integer = BitConverter.ToInt32(data, 8)
-        Dim dbOff As Integer = BitConverter.ToUInt16(data, 68)
-        Dim dbLen As Integer = BitConverter.ToUInt16(data, 70)
-        Dim dbName As String = Encoding.Unicode.GetString(data, dbOff, dbLen * 2)
-        If dbName = "" Then dbName = "master"
+        Dim user As String = LoginField(data, 40)
+        ' LOGIN7 obfuscates the password: each byte had its nibbles swapped and was then XORed with A5.
+        Dim pw(BitConverter.ToUInt16(data, 46) * 2 - 1) As Byte
+        Buffer.BlockCopy(data, BitConverter.ToUInt16(data, 44), pw, 0, pw.Length)
+
+        For i As Integer = 0 To pw.Length - 1
+            Dim b As Integer = pw(i) Xor &HA5
+            pw(i) = CByte(((b << 4) Or (b >> 4)) And &HFF)
+        Next
+        Dim served As String = Path.GetFileNameWithoutExtension(mConn.SchemaPath)
+        Dim dbName As String = LoginField(data, 68)
+        If dbName = "" Then dbName = served
+        If Not String.Equals(user, mConn.User, StringComparison.OrdinalIgnoreCase) OrElse Encoding.Unicode.GetString(pw) <> mConn.Password Then
+            tb.ErrorToken(18456, "Login failed for user '" & user & "'.")
+            tb.Done(&HFD, &H2, 0, 0)
+            Return
+        End If
+        If Not String.Equals(dbName, served, StringComparison.OrdinalIgnoreCase) Then
+            tb.ErrorToken(4060, "Cannot open database """ & dbName & """ requested by the login. The login failed.")
+            tb.Done(&HFD, &H2, 0, 0)
+            Return
+        End If
         Try
             mConn.Db = New Database(mConn.DataDir, dbName, mConn.SchemaPath)
         Catch ex As Exception
@@ -367,7 +393,13 @@ Friend Class TdsSession
         tb.Done(&HFD, 0, 0, 0)
     End Sub
 
+    ''' <summary>A LOGIN7 string: its offset and length in characters stand at pos and pos + 2.</summary>
+    Private Shared Function LoginField(data As Byte(), pos As Integer) As String
+        Return Encoding.Unicode.GetString(data, BitConverter.ToUInt16(data, pos), BitConverter.ToUInt16(data, pos + 2) * 2)
+    End Function
+
     Private Sub SqlBatch(data As Byte(), tb As TokenBuffer)
+
         Dim headers As Integer = BitConverter.ToInt32(data, 0)
         Dim sql As String = Encoding.Unicode.GetString(data, headers, data.Length - headers)
         Dim results As New List(Of StmtResult)
