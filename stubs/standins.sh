@@ -25,7 +25,6 @@ standins_start() {
     mono "$ROOT/stubs/SqlServer/bin/Debug/net48/SqlServerStandIn.exe" $SQL_PORT "$dbdir" \
         "$ROOT/005_VelleDex/sql/SolvenexEnvironmentTest.sql" "$(sed 's/^User ID=\([^;]*\).*/\1/' <<< "$cs")" \
         "$(sed 's/.*;Password=\([^;]*\).*/\1/' <<< "$cs")" > "$RUN/sqlserver.log" 2>&1 &
-
     echo $! >> "$RUN/pids"
 
     # Watchport/H: the program finds it among the serial ports (/dev/ttyUSB*); the CAN adapter is

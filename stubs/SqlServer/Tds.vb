@@ -358,7 +358,6 @@ Friend Class TdsSession
         ' LOGIN7 obfuscates the password: each byte had its nibbles swapped and was then XORed with A5.
         Dim pw(BitConverter.ToUInt16(data, 46) * 2 - 1) As Byte
         Buffer.BlockCopy(data, BitConverter.ToUInt16(data, 44), pw, 0, pw.Length)
-
         For i As Integer = 0 To pw.Length - 1
             Dim b As Integer = pw(i) Xor &HA5
             pw(i) = CByte(((b << 4) Or (b >> 4)) And &HFF)
@@ -399,7 +398,6 @@ Friend Class TdsSession
     End Function
 
     Private Sub SqlBatch(data As Byte(), tb As TokenBuffer)
-
         Dim headers As Integer = BitConverter.ToInt32(data, 0)
         Dim sql As String = Encoding.Unicode.GetString(data, headers, data.Length - headers)
         Dim results As New List(Of StmtResult)
