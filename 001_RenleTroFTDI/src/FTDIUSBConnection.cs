@@ -215,13 +215,13 @@ namespace RenleTro.FTDI
                 if (mFTDIUSB.IsConnected)
                 {
 
-                    // The port is already open, so it is only reconfigured. Each call adds the
-                    // receive handler again, and a repeated Connect on an open port delivers each
-                    // chunk once per extra subscription.
+                    // The port is already open, so it is only reconfigured. The receive handler is
+                    // removed before it is added, so it stays subscribed only once.
                     mFTDIUSB.SetBaudRate(checked((uint)mBaudRate));
                     mFTDIUSB.SetDataCharacteristics(mDataBits, mStopBits, mParity);
                     mFTDIUSB.SetFlowControl(mFlowControl, 0, 0);
                     mFTDIUSB.SetTimeouts(COM_READ_TIMEOUT, COM_WRITE_TIMEOUT);
+                    mFTDIUSB.DataReceived -= this.mFTDIUSB_DataReceived;
                     mFTDIUSB.DataReceived += this.mFTDIUSB_DataReceived;
 
                     OnConnectionStatusChanged(true);
@@ -294,9 +294,12 @@ namespace RenleTro.FTDI
             if (FTDIUSB == null)
                 return false;
 
-            // An open port is accepted without being stored or configured. A closed one falls back
+            // An open port is stored and configured with the stored settings. A closed one falls back
             // to the stored settings and does not use this argument.
-            return FTDIUSB.IsConnected || Connect();
+            if (FTDIUSB.IsConnected)
+                mFTDIUSB = FTDIUSB;
+
+            return Connect();
 
         }
 
