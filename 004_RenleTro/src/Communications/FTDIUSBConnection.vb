@@ -193,6 +193,7 @@ Public Class FTDIUSBConnection
             mFTDIUSB.SetDataCharacteristics(mDataBits, mStopBits, mParity)
             mFTDIUSB.SetFlowControl(mFlowControl, 0, 0)
             mFTDIUSB.SetTimeouts(COM_READ_TIMEOUT, COM_WRITE_TIMEOUT)
+            RemoveHandler mFTDIUSB.DataReceived, AddressOf mFTDIUSB_DataReceived
             AddHandler mFTDIUSB.DataReceived, AddressOf mFTDIUSB_DataReceived
             OnConnectionStatusChanged(True)
             Return True
@@ -240,12 +241,13 @@ Public Class FTDIUSBConnection
     End Function
 
     ''' <summary>
-    ''' Returns True as soon as the given port is open. Otherwise it opens this instance's own
-    ''' configured device.
+    ''' An open port is stored and configured with the stored settings. Otherwise it opens this
+    ''' instance's own configured device.
     ''' </summary>
     Public Overloads Function Connect(ByVal FTDIUSB As FTDIUSBPort) As Boolean
         If (FTDIUSB Is Nothing) Then Return False
-        Return FTDIUSB.IsConnected OrElse Connect()
+        If (FTDIUSB.IsConnected) Then mFTDIUSB = FTDIUSB
+        Return Connect()
     End Function
 
 
