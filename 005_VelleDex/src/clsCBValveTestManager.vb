@@ -574,9 +574,9 @@ Public Class clsCBValveTestManager
 
                     ' Expects text like "AA,BB". Shorter data, or Nothing from TryCast, throws and
                     ' is logged by the catch below.
-                    OldAddress = ValveAddr.Substring(0, 2)
-                    NewAddr = ValveAddr.Substring(3, 2)
-                    Cmnd = String.Format("ASSIGN_VALVE_ADDRESS_{0}_{1}", OldAddress, NewAddr)
+                    NewAddr = ValveAddr.Substring(0, 2)
+                    OldAddress = ValveAddr.Substring(3, 2)
+                    Cmnd = String.Format("ASSIGN_VALVE_ADDRESS_{0}_{1}", NewAddr, OldAddress)
                     Cmnd = Cmnd.Replace(vbCr, "")
                     mCurrentCmd = Cmnd
 

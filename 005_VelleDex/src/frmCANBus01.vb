@@ -331,14 +331,14 @@ Public Class frmCANBus01
 
             If ReturnValu.StartsWith("ASSIGN_VALVE_ADDRESS_") Then
                 'If the return value contains ASSIGN_VALVE_ADDRESS_ (new valve address chnages), send the result of the address change.
-                Dim NewAddr As String = ReturnValu.Substring(24, 2)
-                Dim OrgAddr As String = ReturnValu.Substring(21, 2)
+                Dim OrgAddr As String = ReturnValu.Substring(24, 2)
+                Dim NewAddr As String = ReturnValu.Substring(21, 2)
                 If Reslt Then
                     Rsltstr = "Success"
                 Else
                     Rsltstr = "Failed"
                 End If
-                Dim tmpMsg As String = String.Format("Valve Address Change from {0} to {1} {2}", NewAddr, OrgAddr, Rsltstr)
+                Dim tmpMsg As String = String.Format("Valve Address Change from {0} to {1} {2}", OrgAddr, NewAddr, Rsltstr)
                 BigMessageBox.Show(tmpMsg, "Change Address Result", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions))
                 ' The valve list is searched again so both views show the valve under its new
                 ' address.
