@@ -123,8 +123,8 @@ Public Class DigitalIO
         Dim EventObjs() As Threading.WaitHandle = New Threading.WaitHandle() {ShutdownEvent, mMsgQueue.WaitDequeue}
         Dim bDone As Boolean = False
         Dim bPreviouslyConnected As Boolean = False
-        ' Holds WaitAny's result (a handle index or the timeout code), not a duration.
-        Dim pollMs As Integer = -1
+        ' Holds WaitAny's result (a handle index or the timeout code).
+        Dim waitResult As Integer = -1
 
         Do
             Try
@@ -149,10 +149,10 @@ Public Class DigitalIO
             If (ShutdownEvent.WaitOne(0, False)) Then
                 bDone = True
             Else
-                pollMs = Threading.WaitHandle.WaitAny(EventObjs, WAKEUP_INTERVAL_MS, False)
-                ' 258 is WaitHandle.WaitTimeout, meaning nothing was signalled. A failed ping
-                ' forces a disconnect, so the next pass goes down the reconnect path.
-                If (pollMs = 258 AndAlso mClient.IsConnected AndAlso Not SendPacket("MSG", 1, New StatusPing().XmlSerialize())) Then
+                waitResult = Threading.WaitHandle.WaitAny(EventObjs, WAKEUP_INTERVAL_MS, False)
+                ' WaitTimeout means nothing was signalled. A failed ping forces a disconnect, so
+                ' the next pass goes down the reconnect path.
+                If (waitResult = Threading.WaitHandle.WaitTimeout AndAlso mClient.IsConnected AndAlso Not SendPacket("MSG", 1, New StatusPing().XmlSerialize())) Then
                     mClient.Disconnect()
                 End If
             End If

@@ -44,7 +44,7 @@ Public Class FTDIUSBConnection
 
     Public Sub New(ByVal Location As UInteger, ByVal BaudRate As UInteger, _
       ByVal DataBits As FTDI.Data_Bits, ByVal Parity As FTDI.Parity, ByVal StopBits As FTDI.Stop_Bits)
-        Me.New(Location, BaudRate, DataBits, Parity, StopBits, 0)
+        Me.New(Location, BaudRate, DataBits, Parity, StopBits, FTDI.Flow_Control.NONE)
     End Sub
 
     ''' <summary>
@@ -70,7 +70,7 @@ Public Class FTDIUSBConnection
     ''' </summary>
     Public Sub New(ByVal SerialNumber As String, ByVal BaudRate As UInteger, _
       ByVal DataBits As FTDI.Data_Bits, ByVal Parity As FTDI.Parity, ByVal StopBits As FTDI.Stop_Bits)
-        Me.New(SerialNumber, BaudRate, DataBits, Parity, StopBits, 0)
+        Me.New(SerialNumber, BaudRate, DataBits, Parity, StopBits, FTDI.Flow_Control.NONE)
     End Sub
 
     ''' <summary>
@@ -256,7 +256,7 @@ Public Class FTDIUSBConnection
     ''' </summary>
     Public Overloads Function Connect(ByVal Location As UInteger, ByVal BaudRate As UInteger, _
       ByVal DataBits As FTDI.Data_Bits, ByVal Parity As FTDI.Parity, ByVal StopBits As FTDI.Stop_Bits) As Boolean
-        Return Connect(Location, BaudRate, DataBits, Parity, StopBits, 0)
+        Return Connect(Location, BaudRate, DataBits, Parity, StopBits, FTDI.Flow_Control.NONE)
     End Function
 
     Public Overloads Function Connect(ByVal Location As UInteger, ByVal BaudRate As UInteger, _
@@ -279,7 +279,7 @@ Public Class FTDIUSBConnection
     ''' </summary>
     Public Overloads Function Connect(ByVal SerialNumber As String, ByVal BaudRate As UInteger, _
      ByVal DataBits As FTDI.Data_Bits, ByVal Parity As FTDI.Parity, ByVal StopBits As FTDI.Stop_Bits) As Boolean
-        Return Connect(SerialNumber, BaudRate, DataBits, Parity, StopBits, 0)
+        Return Connect(SerialNumber, BaudRate, DataBits, Parity, StopBits, FTDI.Flow_Control.NONE)
     End Function
 
     Public Overloads Function Connect(ByVal SerialNumber As String, ByVal BaudRate As UInteger, _
