@@ -94,7 +94,7 @@ Public Class clsEnvironmentManager
 
     Protected mCurrentState As CtrlState = CtrlState.Stopped
 
-    Private dsSolvenex3 As New dsSolvenexEnvironmentTest
+    Private dsSolvenex As New dsSolvenexEnvironmentTest
     Private taProfileMaster As New dsSolvenexEnvironmentTestTableAdapters.ProfileMasterTableAdapter
     Private mrwProfileMstr As dsSolvenexEnvironmentTest.ProfileMasterRow
 
@@ -326,7 +326,7 @@ Public Class clsEnvironmentManager
                     Select Case dwReturn
                         Case 0
                         Case 1
-                        Case 258
+                        Case Threading.WaitHandle.WaitTimeout
                             ' timeout
                     End Select
                 End If
@@ -711,7 +711,7 @@ Public Class clsEnvironmentManager
         If Not CurStep Is Nothing Then PrevStep = CurStep
         Dim rwProfileDtl As dsSolvenexEnvironmentTest.ProfileDetailRow
 
-        For Each rwProfileDtl In dsSolvenex3.ProfileDetail.Rows
+        For Each rwProfileDtl In dsSolvenex.ProfileDetail.Rows
             If rwProfileDtl._Step = PrevStep._Step + 1 Then
                 mrwCurrentProfileDtl = rwProfileDtl
                 CurStep = Nothing
@@ -778,7 +778,7 @@ Public Class clsEnvironmentManager
                 Else
                     ' The completion row is only built for display. It is never added to
                     ' ProfileDetail, so no adapter writes it.
-                    Dim rwProfileDtl As dsSolvenexEnvironmentTest.ProfileDetailRow = dsSolvenex3.ProfileDetail.NewProfileDetailRow
+                    Dim rwProfileDtl As dsSolvenexEnvironmentTest.ProfileDetailRow = dsSolvenex.ProfileDetail.NewProfileDetailRow
                     With rwProfileDtl
                         .ProfileKey = mrwProfileMstr.ProfileKey
                         ._Step = mProfileDtl_LastStep + 1
@@ -810,7 +810,7 @@ Public Class clsEnvironmentManager
         RaiseEvent MistOnOff(My.Settings.MistOutputPin, False)
 
         'Write Result Detail Record
-        Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow = dsSolvenex3.ResultDetail.NewResultDetailRow
+        Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow = dsSolvenex.ResultDetail.NewResultDetailRow
         With rwResultDtl
             .ResultMstrKey = rwResultMaster.ResultMstrKey
             .ProfileStep = mrwCurrentProfileDtl._Step
@@ -823,15 +823,15 @@ Public Class clsEnvironmentManager
             .EndEdit()
         End With
 
-        dsSolvenex3.ResultDetail.AddResultDetailRow(rwResultDtl)
+        dsSolvenex.ResultDetail.AddResultDetailRow(rwResultDtl)
         AppLogger.LogMsg(LogLevel.DEBUG, "clsEnvironmentManager.ProcessEnvironmentCycle:  Write Result Detail")
-        taResultDtl.Update(dsSolvenex3.ResultDetail)
+        taResultDtl.Update(dsSolvenex.ResultDetail)
         taResultDtl.Connection.Close()
     End Sub
 
     Private Sub EndEnvironmentCycle()
         Try
-            Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow = dsSolvenex3.ResultDetail.NewResultDetailRow
+            Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow = dsSolvenex.ResultDetail.NewResultDetailRow
             With rwResultDtl
                 .ResultMstrKey = rwResultMaster.ResultMstrKey
                 .RecordType = "Environment"
@@ -844,8 +844,8 @@ Public Class clsEnvironmentManager
             End With
 
             AppLogger.LogMsg(LogLevel.DEBUG, "clsEnvironmentManager.EndEnvironmentCycle: -Write Result Detail - CurStep=  {0}", CurStep.StepEvent.ToString)
-            dsSolvenex3.ResultDetail.AddResultDetailRow(rwResultDtl)
-            taResultDtl.Update(dsSolvenex3.ResultDetail)
+            dsSolvenex.ResultDetail.AddResultDetailRow(rwResultDtl)
+            taResultDtl.Update(dsSolvenex.ResultDetail)
             taResultDtl.Connection.Close()
 
             mCurrentState = CtrlState.Shutdown
@@ -863,16 +863,16 @@ Public Class clsEnvironmentManager
     ''' </summary>
     Public Sub GetEnvironmentDetlRows(ByVal pProfileMstrKey As Integer)
         Try
-            dsSolvenex3.ProfileDetail.Clear()
-            taProfileDetail.FillByProfileKey(dsSolvenex3.ProfileDetail, pProfileMstrKey)
-            'if dsSolvenex3.ProfileDetail contains rows return 
-            If dsSolvenex3.ProfileDetail.Count > 0 Then
-                For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex3.ProfileDetail
+            dsSolvenex.ProfileDetail.Clear()
+            taProfileDetail.FillByProfileKey(dsSolvenex.ProfileDetail, pProfileMstrKey)
+            'if dsSolvenex.ProfileDetail contains rows return 
+            If dsSolvenex.ProfileDetail.Count > 0 Then
+                For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex.ProfileDetail
                     If rw._Step > mProfileDtl_LastStep Then mProfileDtl_LastStep = rw._Step
                 Next
 
             Else
-                Dim rwProfileDtl As dsSolvenexEnvironmentTest.ProfileDetailRow = dsSolvenex3.ProfileDetail.NewProfileDetailRow
+                Dim rwProfileDtl As dsSolvenexEnvironmentTest.ProfileDetailRow = dsSolvenex.ProfileDetail.NewProfileDetailRow
                 With rwProfileDtl
                     .ProfileKey = pProfileMstrKey
                     .ProfileDtlKey = 999999
@@ -893,10 +893,10 @@ Public Class clsEnvironmentManager
                     .SetTimeIntervalHumidNull()
                     .EndEdit()
                 End With
-                dsSolvenex3.ProfileDetail.AddProfileDetailRow(rwProfileDtl)
+                dsSolvenex.ProfileDetail.AddProfileDetailRow(rwProfileDtl)
                 ' AcceptChanges marks the placeholder Unchanged, so an Update on ProfileDetail
                 ' would not insert it.
-                dsSolvenex3.ProfileDetail.AcceptChanges()
+                dsSolvenex.ProfileDetail.AcceptChanges()
                 mProfileDtl_LastStep = 1
             End If
         Catch ex As Exception
@@ -1102,8 +1102,8 @@ Public Class clsEnvironmentManager
         Try
             AppLogger.LogMsg(LogLevel.DEBUG, "clsEnvironmentManager.WriteTestResultRec: ")
             Dim ctr As Integer = 0
-            dsSolvenex3.ResultDetail.Clear()
-            Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow = dsSolvenex3.ResultDetail.NewResultDetailRow
+            dsSolvenex.ResultDetail.Clear()
+            Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow = dsSolvenex.ResultDetail.NewResultDetailRow
             With rwResultDtl
                 .ResultMstrKey = rwResultMaster.ResultMstrKey
                 .ProfileStep = CurStep._Step
@@ -1115,9 +1115,9 @@ Public Class clsEnvironmentManager
                 .TimeStamp = Now()
                 .EndEdit()
             End With
-            dsSolvenex3.ResultDetail.AddResultDetailRow(rwResultDtl)
+            dsSolvenex.ResultDetail.AddResultDetailRow(rwResultDtl)
             AppLogger.LogMsg(LogLevel.DEBUG, "clsEnvironmentManager.WriteTestResultRec: ")
-            ctr = taResultDtl.Update(dsSolvenex3.ResultDetail)
+            ctr = taResultDtl.Update(dsSolvenex.ResultDetail)
             taResultDtl.Connection.Close()
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.ERR, "clsEnvironmentManager.WriteResultDtlRec: Exception:" & ex.ToString)
@@ -1127,8 +1127,8 @@ Public Class clsEnvironmentManager
     Private Sub WriteResultDtlRec(ByVal pRecType As String, ByVal pRecDesc As String)
         Try
             Dim ctr As Integer = 0
-            dsSolvenex3.ResultDetail.Clear()
-            Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow = dsSolvenex3.ResultDetail.NewResultDetailRow
+            dsSolvenex.ResultDetail.Clear()
+            Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow = dsSolvenex.ResultDetail.NewResultDetailRow
             With rwResultDtl
                 .ResultMstrKey = rwResultMaster.ResultMstrKey
                 .ProfileStep = mrwCurrentProfileDtl._Step
@@ -1140,8 +1140,8 @@ Public Class clsEnvironmentManager
                 .TimeStamp = Now()
                 .EndEdit()
             End With
-            dsSolvenex3.ResultDetail.AddResultDetailRow(rwResultDtl)
-            ctr = taResultDtl.Update(dsSolvenex3.ResultDetail)
+            dsSolvenex.ResultDetail.AddResultDetailRow(rwResultDtl)
+            ctr = taResultDtl.Update(dsSolvenex.ResultDetail)
             taResultDtl.Connection.Close()
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.ERR, "clsEnvironmentManager.WriteTestResultRec: Exception:" & ex.ToString)
@@ -1159,7 +1159,7 @@ Public Class clsEnvironmentManager
             Dim Ch_ctr As Integer = 0
             Dim VldID As String = ""
             Dim VldDesc As String = ""
-            dsSolvenex3.ResultDetail.Clear()
+            dsSolvenex.ResultDetail.Clear()
             For Each pTCTemp As Double In pTCTemperature
                 ' A reading of Double.MaxValue writes no row, but Ch_ctr still advances so later
                 ' channels keep their numbers.
@@ -1174,7 +1174,7 @@ Public Class clsEnvironmentManager
                         Next
                     End If
 
-                    Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow = dsSolvenex3.ResultDetail.NewResultDetailRow
+                    Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow = dsSolvenex.ResultDetail.NewResultDetailRow
                     With rwResultDtl
                         .ResultMstrKey = rwResultMaster.ResultMstrKey
                         .ProfileStep = mrwCurrentProfileDtl._Step
@@ -1192,7 +1192,7 @@ Public Class clsEnvironmentManager
                         .TimeStamp = Now()
                         .EndEdit()
                     End With
-                    dsSolvenex3.ResultDetail.AddResultDetailRow(rwResultDtl)
+                    dsSolvenex.ResultDetail.AddResultDetailRow(rwResultDtl)
                 End If
                 Ch_ctr = Ch_ctr + 1
                 ' Cleared per channel, so an unmatched channel gets the default description, not
@@ -1200,7 +1200,7 @@ Public Class clsEnvironmentManager
                 VldID = ""
                 VldDesc = ""
             Next
-            ctr = taResultDtl.Update(dsSolvenex3.ResultDetail)
+            ctr = taResultDtl.Update(dsSolvenex.ResultDetail)
             taResultDtl.Connection.Close()
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.ERR, "clsEnvironmentManagerWriteThermalCoupleResults: Exception:" & ex.ToString)

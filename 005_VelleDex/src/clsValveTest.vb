@@ -64,7 +64,7 @@ Public Class clsValveTest
     Private stmrClose As Timers.Timer
     Private stmrTimeOut As Timers.Timer
 
-    Private dsSolvenex3 As dsSolvenexEnvironmentTest
+    Private dsSolvenex As dsSolvenexEnvironmentTest
     Private tblResltDtl As New dsSolvenexEnvironmentTest.ResultDetailDataTable
     Private tarsltdtl As New dsSolvenexEnvironmentTestTableAdapters.ResultDetailTableAdapter
 
@@ -711,45 +711,45 @@ Public Class clsValveTest
             AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.ReceivedValveResponse; Feedback Pin= {0}", pPinNbr.ToString)
 
             Dim ReceivedResponseAllValves As Boolean = True
-            For Each mValves As clsValve In ValvesInGroup
+            For Each vlv As clsValve In ValvesInGroup
 
-                If mValves.FeedBackPin = pPinNbr Then
+                If vlv.FeedBackPin = pPinNbr Then
 
                     'if verification type is open and testphase = ready to verify open (ie haven't received
                     'open response yet and it's not equal to testing_opentimer or testing_closetimer
-                    mValves.OpenVerificationTime = Now
+                    vlv.OpenVerificationTime = Now
 
                     If Me.mVerificationType.ToUpper = "OPEN" Then
-                        AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.ReceivedValveResponse -Verify Type=Open; ValveTestPhase= {0}", mValves.ValveTestPhase.ToString)
-                        mValves.CycleStatus = CycleStat.Open
+                        AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.ReceivedValveResponse -Verify Type=Open; ValveTestPhase= {0}", vlv.ValveTestPhase.ToString)
+                        vlv.CycleStatus = CycleStat.Open
                         ' Only the first response in a cycle is counted as a pass. Later ones for
                         ' the same valve change nothing but the open time and status.
-                        If mValves.ValveTestPhase = TestSequence.WaitForOpenVerify Then
-                            mValves.ValveTestPhase = TestSequence.ReceivedOpenVerify
-                            mValves.PassCount += 1
-                            mValves.TestResult = TestResult.Passed
+                        If vlv.ValveTestPhase = TestSequence.WaitForOpenVerify Then
+                            vlv.ValveTestPhase = TestSequence.ReceivedOpenVerify
+                            vlv.PassCount += 1
+                            vlv.TestResult = TestResult.Passed
                             mRecordType = "VCT-ReceivedInput"
-                            mDescription = "Valve:  " & mValves.ValveNbr.ToString & " valve has opened"
-                            vtWriteTestResultRec(mValves.ValveNbr)
+                            mDescription = "Valve:  " & vlv.ValveNbr.ToString & " valve has opened"
+                            vtWriteTestResultRec(vlv.ValveNbr)
                         End If
 
                     ElseIf mVerificationType.ToUpper = "CLOSE" Then
-                        AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.ReceivedValveResponse -Verify Type=Close; ValveTestPhase= {0}", mValves.ValveTestPhase.ToString)
+                        AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.ReceivedValveResponse -Verify Type=Close; ValveTestPhase= {0}", vlv.ValveTestPhase.ToString)
                         ' Under CLOSE verification, an open response only marks the valve as Open
                         ' for the all-responded check.
-                        mValves.ValveTestPhase = TestSequence.Open
+                        vlv.ValveTestPhase = TestSequence.Open
                     Else
-                        mValves.ValveTestPhase = TestSequence.ReceivedOpenVerify
-                        mValves.CycleStatus = CycleStat.Open
+                        vlv.ValveTestPhase = TestSequence.ReceivedOpenVerify
+                        vlv.CycleStatus = CycleStat.Open
                     End If
 
                 End If
                 ' A valve counts as responded when its phase is ReceivedOpenVerify or Open. An
                 ' empty group counts as all responded.
-                If mValves.ValveTestPhase <> TestSequence.ReceivedOpenVerify And mValves.ValveTestPhase <> TestSequence.Open Then
+                If vlv.ValveTestPhase <> TestSequence.ReceivedOpenVerify And vlv.ValveTestPhase <> TestSequence.Open Then
                     ReceivedResponseAllValves = False
                 End If
-            Next mValves
+            Next vlv
 
             ' Once every valve has responded, the timeout is cancelled. Only OPEN verification
             ' then starts the open period.
@@ -777,40 +777,40 @@ Public Class clsValveTest
         Try
             AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.LostInput; PinNbr= {0}", pValveNbr.ToString)
             Dim ReceivedResponseAllValves As Boolean = True
-            For Each mValves As clsValve In ValvesInGroup
-                If mValves.ValveNbr = pValveNbr Then
+            For Each vlv As clsValve In ValvesInGroup
+                If vlv.ValveNbr = pValveNbr Then
                     If Me.VerificationType.ToUpper = "OPEN" Then
-                        mValves.CycleStatus = CycleStat.Close
+                        vlv.CycleStatus = CycleStat.Close
                     ElseIf Me.VerificationType.ToUpper = "CLOSE" Then
-                        AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.LostInput -Verify Type=Close; ValveTestPhase= {0}", mValves.ValveTestPhase.ToString)
+                        AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.LostInput -Verify Type=Close; ValveTestPhase= {0}", vlv.ValveTestPhase.ToString)
                         ' As with opening, only the first close response in a cycle counts as a
                         ' pass.
-                        If mValves.ValveTestPhase = TestSequence.WaitForCloseVerify Then
+                        If vlv.ValveTestPhase = TestSequence.WaitForCloseVerify Then
 
-                            mValves.ValveTestPhase = TestSequence.ReceivedCloseVerify
-                            mValves.PassCount += 1
-                            mValves.TestResult = TestResult.Passed
-                            mValves.CloseVerificationTime = Now
+                            vlv.ValveTestPhase = TestSequence.ReceivedCloseVerify
+                            vlv.PassCount += 1
+                            vlv.TestResult = TestResult.Passed
+                            vlv.CloseVerificationTime = Now
                         End If
                     End If
 
                     ' Under NONE verification a lost input is not recorded.
                     If Me.VerificationType.ToUpper = "OPEN" Or Me.VerificationType.ToUpper = "CLOSE" Then
                         mRecordType = "VCT-InputLost"
-                        mDescription = "Valve Nbr = " & mValves.ValveNbr.ToString & "; TestCount = " & mValves.TestCount.ToString & ";  Verification Type = " & Me.VerificationType
+                        mDescription = "Valve Nbr = " & vlv.ValveNbr.ToString & "; TestCount = " & vlv.TestCount.ToString & ";  Verification Type = " & Me.VerificationType
                         AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.LostInput  RecType=: " & Me.RecordType & "  Desc=: " & Me.mDescription)
-                        vtWriteTestResultRec(mValves.ValveNbr)
+                        vtWriteTestResultRec(vlv.ValveNbr)
                     End If
                 End If
 
-                AppLogger.LogMsg(LogLevel.Debug, "ClsValveTest.LostInput-Test of ReceivedResponseAllValves - Valve#= {0}; Testphase= {1}", mValves.ValveNbr.ToString, mValves.ValveTestPhase.ToString)
+                AppLogger.LogMsg(LogLevel.Debug, "ClsValveTest.LostInput-Test of ReceivedResponseAllValves - Valve#= {0}; Testphase= {1}", vlv.ValveNbr.ToString, vlv.ValveTestPhase.ToString)
                 ' Every valve must show ReceivedOpenVerify or ReceivedCloseVerify. A valve still
                 ' at Open or WaitForCloseVerify holds back the close timer.
-                If mValves.ValveTestPhase <> TestSequence.ReceivedOpenVerify And mValves.ValveTestPhase <> TestSequence.ReceivedCloseVerify Then
+                If vlv.ValveTestPhase <> TestSequence.ReceivedOpenVerify And vlv.ValveTestPhase <> TestSequence.ReceivedCloseVerify Then
                     ReceivedResponseAllValves = False
                     AppLogger.LogMsg(LogLevel.Debug, "ClsValveTest.LostInput-ReceivedResponseAllValves = 'False'")
                 End If
-            Next mValves
+            Next vlv
 
             If ReceivedResponseAllValves = True Then
                 AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.LostInput -ReceivedResponseAllValves")

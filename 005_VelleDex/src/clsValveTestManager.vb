@@ -58,7 +58,7 @@ Public Class clsValveTestManager : Inherits ThreadManager
         Faulted
     End Enum
 
-    Public Delegate Sub CycleValveDelegate(pValveNbr As Integer, pOnOff As Boolean)
+    Public Delegate Sub CycleValveDelegate(pControlPin As Integer, pOnOff As Boolean)
     Public Event CycleValve As CycleValveDelegate
 
     ''' <summary>
@@ -89,7 +89,7 @@ Public Class clsValveTestManager : Inherits ThreadManager
     End Class
 
     ' DB Dataset and table adapters
-    Dim dsSolvenex2 As New dsSolvenexEnvironmentTest
+    Dim dsSolvenex As New dsSolvenexEnvironmentTest
     Dim taTestResult As New dsSolvenexEnvironmentTestTableAdapters.ResultMasterTableAdapter
     Dim taTestResultDtl As New dsSolvenexEnvironmentTestTableAdapters.ResultDetailTableAdapter
 
@@ -276,8 +276,8 @@ Public Class clsValveTestManager : Inherits ThreadManager
         mEventQueue.Enqueue(New CtrlEvent(CtrlEventId.ReceivedInput, pInputChg))
 
     End Sub
-    Public Sub LostInput(pInpugChg As InputChange)
-        mEventQueue.Enqueue(New CtrlEvent(CtrlEventId.LostInput, pInpugChg))
+    Public Sub LostInput(pInputChg As InputChange)
+        mEventQueue.Enqueue(New CtrlEvent(CtrlEventId.LostInput, pInputChg))
 
     End Sub
 
@@ -538,7 +538,7 @@ Public Class clsValveTestManager : Inherits ThreadManager
                 ' Handlers are attached before StartTest so cycle requests raised during the start
                 ' are queued.
                 AddHandler vt.ValveCycle, AddressOf mValveTest_ValveCycle
-                AddHandler vt.ValveCycleTestComplete, AddressOf mValveTest_ValveCycleTestCompete
+                AddHandler vt.ValveCycleTestComplete, AddressOf mValveTest_ValveCycleTestComplete
 
                 Dim timerCtr As Integer = 0
                 ' Waits up to 10 × 100 ms, about 1 s per valve test, for rwProfileDetl to be set
@@ -583,7 +583,7 @@ Public Class clsValveTestManager : Inherits ThreadManager
 
     End Sub
 
-    Private Sub mValveTest_ValveCycleTestCompete(pValveTest As clsValveTest, TestAllComplete As Boolean)
+    Private Sub mValveTest_ValveCycleTestComplete(pValveTest As clsValveTest, TestAllComplete As Boolean)
 
         Try
 
@@ -600,7 +600,7 @@ Public Class clsValveTestManager : Inherits ThreadManager
 
             End If
 
-            AppLogger.LogMsg(LogLevel.Debug, "clsValveTestManager.mValveTest_ValveCycleTestCompete: RaisedEvent ValveCycleComplete RecordType=" & pValveTest.RecordType)
+            AppLogger.LogMsg(LogLevel.Debug, "clsValveTestManager.mValveTest_ValveCycleTestComplete: RaisedEvent ValveCycleComplete RecordType=" & pValveTest.RecordType)
 
 
             ' TestComplete is queued only once every valve test in ValveList reports Completed;
@@ -624,7 +624,7 @@ Public Class clsValveTestManager : Inherits ThreadManager
 
         Catch ex As Exception
 
-            AppLogger.LogMsg(LogLevel.Error, "clsValveTestManager.mValveTest_ValveCycleTestCompete: Exception:" & ex.ToString)
+            AppLogger.LogMsg(LogLevel.Error, "clsValveTestManager.mValveTest_ValveCycleTestComplete: Exception:" & ex.ToString)
 
         End Try
 
@@ -718,10 +718,10 @@ Public Class clsValveTestManager : Inherits ThreadManager
 
             Dim jnk As Integer = 0
 
-            ' dsSolvenex2 is reused across calls; clearing it keeps Update from resending rows
+            ' dsSolvenex is reused across calls; clearing it keeps Update from resending rows
             ' from an earlier call.
-            dsSolvenex2.ResultDetail.Clear()
-            Dim rwResDtl As ResultDetailRow = dsSolvenex2.ResultDetail.NewResultDetailRow()
+            dsSolvenex.ResultDetail.Clear()
+            Dim rwResDtl As ResultDetailRow = dsSolvenex.ResultDetail.NewResultDetailRow()
             With rwResDtl
                 .ResultMstrKey = rwResultMstr.ResultMstrKey
                 .ProfileStep = rwProfileDetl._Step
@@ -739,8 +739,8 @@ Public Class clsValveTestManager : Inherits ThreadManager
                 .EndEdit()
             End With
 
-            dsSolvenex2.ResultDetail.AddResultDetailRow(rwResDtl)
-            jnk = taTestResultDtl.Update(dsSolvenex2.ResultDetail)
+            dsSolvenex.ResultDetail.AddResultDetailRow(rwResDtl)
+            jnk = taTestResultDtl.Update(dsSolvenex.ResultDetail)
 
 
             taTestResultDtl.Connection.Close()

@@ -158,15 +158,15 @@ Public Class frmCanBusTestDtl
 			' CommandName and its position is counted by hand.
 			For Each obj As Object In cboCommand.Items
 				Dim r As Data.DataRowView = DirectCast(obj, Data.DataRowView)
-				Dim rProfileMaster As dsSolvenexEnvironmentTest.CanBusCommandsRow = DirectCast(r.Row, dsSolvenexEnvironmentTest.CanBusCommandsRow)
-				If rProfileMaster.CommandName.ToString = rwCanProfileDtl.CommandName Then
+				Dim rCanBusCommand As dsSolvenexEnvironmentTest.CanBusCommandsRow = DirectCast(r.Row, dsSolvenexEnvironmentTest.CanBusCommandsRow)
+				If rCanBusCommand.CommandName = rwCanProfileDtl.CommandName Then
 					' Setting the command fires cboCommand_SelectedIndexChanged, which resets
 					' direction, degrees, jog steps and result to new-step defaults. The row's own
 					' values must be set after this so they are not lost.
 					cboCommand.SelectedIndex = i
 					' Keeps the matched command row, because Save and the enable rules below read
 					' its HasDirection, HasPosition, HasResult and Command.
-					rwCanBusCommands = rProfileMaster
+					rwCanBusCommands = rCanBusCommand
 					Exit For
 				End If
 				i += 1
@@ -443,11 +443,11 @@ Public Class frmCanBusTestDtl
 			' are skipped.
 			If cboCommand.SelectedIndex >= 0 AndAlso cboCommand.SelectedValue IsNot Nothing Then
 				rwCanBusCommands = Nothing
-				For Each rProfileMaster As dsSolvenexEnvironmentTest.CanBusCommandsRow In tblCanBusCommands.Rows
+				For Each rCanBusCommand As dsSolvenexEnvironmentTest.CanBusCommandsRow In tblCanBusCommands.Rows
 					' SelectedValue is the Command column (ValueMember), so matching is by command
 					' code, not name.
-					If cboCommand.SelectedValue.ToString = rProfileMaster.Command Then
-						rwCanBusCommands = rProfileMaster
+					If cboCommand.SelectedValue.ToString = rCanBusCommand.Command Then
+						rwCanBusCommands = rCanBusCommand
 						Exit For
 					End If
 				Next

@@ -166,8 +166,8 @@ Partial Public Class frmMain
             mOmegaDAQ = New clsOmega2401DAQ
 
             'Associate the Event Handler for the StatusChange event with the Event Function...
-            AddHandler mOmegaDAQ.ConnectionStatusChanged, AddressOf mOmegaDAC_ConnectionStatusChanged 'Handle Status changes
-            AddHandler mOmegaDAQ.StatusChange, AddressOf mOmegaDAC_StateChanged 'Handle Status changes
+            AddHandler mOmegaDAQ.ConnectionStatusChanged, AddressOf mOmegaDAQ_ConnectionStatusChanged 'Handle Status changes
+            AddHandler mOmegaDAQ.StatusChange, AddressOf mOmegaDAQ_StateChanged 'Handle Status changes
 
             ' The DAQ is configured before Start, which launches its connection thread.
             mOmegaDAQ.InputRange = InputRange.B030Mv

@@ -162,10 +162,10 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub mOmegaDAC_ConnectionStatusChanged(ByVal IsConnected As Boolean)
+    Private Sub mOmegaDAQ_ConnectionStatusChanged(ByVal IsConnected As Boolean)
         Try
             If Me.InvokeRequired Then
-                Dim d As New clsOmega2401DAQ.ConnectionStatusChangedDelegate(AddressOf mOmegaDAC_ConnectionStatusChanged)
+                Dim d As New clsOmega2401DAQ.ConnectionStatusChangedDelegate(AddressOf mOmegaDAQ_ConnectionStatusChanged)
                 Me.BeginInvoke(d, New Object() {IsConnected})
                 Return
             End If
@@ -188,10 +188,10 @@ Partial Public Class frmMain
                                    ex.ToString)
         End Try
     End Sub
-    Private Sub mOmegaDAC_StateChanged(psender As clsOmega2401DAQ, _
+    Private Sub mOmegaDAQ_StateChanged(psender As clsOmega2401DAQ, _
                                        pStatus As clsOmega2401DAQ.CtrlState)
         If Me.InvokeRequired Then
-            Dim d As New clsOmega2401DAQ.StatusChangeDelegate(AddressOf mOmegaDAC_StateChanged)
+            Dim d As New clsOmega2401DAQ.StatusChangeDelegate(AddressOf mOmegaDAQ_StateChanged)
             Me.BeginInvoke(d, New Object() {psender, pStatus})
             Return
         End If
@@ -331,17 +331,17 @@ Partial Public Class frmMain
 
 #Region " ValveTestControl Event Handlers "
 
-    Private Sub mValveTestMgr_CycleValve(pValveNbr As Integer, _
+    Private Sub mValveTestMgr_CycleValve(pControlPin As Integer, _
                                          pOnOff As Boolean)
 
         Try
             If Me.InvokeRequired Then
                 Dim d As New clsValveTestManager.CycleValveDelegate(AddressOf mValveTestMgr_CycleValve)
-                Me.BeginInvoke(d, New Object() {pValveNbr, pOnOff})
+                Me.BeginInvoke(d, New Object() {pControlPin, pOnOff})
                 Return
             End If
 
-            Call CycleValve(pValveNbr, pOnOff)
+            Call CycleValve(pControlPin, pOnOff)
         Catch ex As Exception
             AppLogger.LogMsgUncond(LogLevel.ErrorMsg, "Error in frmMain.mValveTestMgr_CycleValve:  Error={0}", ex.ToString)
         End Try
@@ -466,7 +466,7 @@ Partial Public Class frmMain
 
 #End Region
 
-    Private Sub CycleValve(ByVal ValveNbr As Integer, _
+    Private Sub CycleValve(ByVal ControlPin As Integer, _
                            ByVal OnOff As Boolean)
         Try
             Dim ctrlPin As Byte
@@ -475,9 +475,9 @@ Partial Public Class frmMain
             Dim ValveNumber As Integer = -1
             Dim vStatus As ValveStatus
 
-            ' The valve number passed in is the digital output pin. CByte throws for values
-            ' outside 0 to 255, and that error is logged by the Catch below.
-            ctrlPin = CByte(ValveNbr)
+            ' The control pin is the digital output. CByte throws for values outside 0 to 255,
+            ' and that error is logged by the Catch below.
+            ctrlPin = CByte(ControlPin)
             oc = New OutputChange(ctrlPin, OnOff)
 
             ' Each output change is sent as one XML-serialized OutputChange packet.
@@ -491,7 +491,7 @@ Partial Public Class frmMain
             ' This maps the control pin back to the profile's valve number. If several rows share
             ' the pin, the last one wins. If none match, ValveNumber stays -1.
             For Each vlv As dsSolvenexEnvironmentTest.ProfileValveTestDtlRow In dsSolvenex.ProfileValveTestDtl
-                If ValveNbr = vlv.Controlpin Then
+                If ControlPin = vlv.Controlpin Then
                     ValveNumber = vlv.ValveNbr
                 End If
             Next

@@ -1,5 +1,5 @@
 Public Class frmProfileDetails
-    Private dsSolvenex2 As New dsSolvenexEnvironmentTest
+    Private dsSolvenex As New dsSolvenexEnvironmentTest
     Private taProfileDtl1 As New dsSolvenexEnvironmentTestTableAdapters.ProfileDetailTableAdapter
     Private taProfileMstr1 As New dsSolvenexEnvironmentTestTableAdapters.ProfileMasterTableAdapter
     Private rwProfileMaster As dsSolvenexEnvironmentTest.ProfileMasterRow
@@ -73,15 +73,15 @@ Public Class frmProfileDetails
             Set_DBConnectionString()
             HideFields()
             If ProfileKey <> 0 Then
-                taProfileMstr1.FillByProfileKey(dsSolvenex2.ProfileMaster, ProfileKey)
+                taProfileMstr1.FillByProfileKey(dsSolvenex.ProfileMaster, ProfileKey)
                 ' Nothing is shown unless exactly one master row matches ProfileKey. A key of 0
                 ' leaves the form empty.
-                If dsSolvenex2.ProfileMaster.Rows.Count = 1 Then
+                If dsSolvenex.ProfileMaster.Rows.Count = 1 Then
                     ' The grid is bound to this form's own dataset, so the rows filled below are
                     ' the ones shown.
-                    dgvProfileDtls.DataSource = dsSolvenex2
+                    dgvProfileDtls.DataSource = dsSolvenex
                     dgvProfileDtls.DataMember = "ProfileDetail"
-                    rwProfileMaster = dsSolvenex2.ProfileMaster.Rows(0)
+                    rwProfileMaster = dsSolvenex.ProfileMaster.Rows(0)
                     lblProfileName.Text = rwProfileMaster.ProfileName
                     GetDetailRecords()
                 End If
@@ -91,7 +91,7 @@ Public Class frmProfileDetails
             MsgBox(ex.ToString())
         End Try
 
-        dtlRecCnt = dsSolvenex2.ProfileDetail.Rows.Count
+        dtlRecCnt = dsSolvenex.ProfileDetail.Rows.Count
 
     End Sub
 
@@ -104,9 +104,9 @@ Public Class frmProfileDetails
     Private Sub GetDetailRecords()
 
         Try
-            taProfileDtl1.FillByProfileKey(dsSolvenex2.ProfileDetail, rwProfileMaster.ProfileKey)
-            tssRecCount.Text = " " + dsSolvenex2.ProfileDetail.Rows.Count.ToString + " "
-            If dsSolvenex2.ProfileDetail.Rows.Count > 0 Then
+            taProfileDtl1.FillByProfileKey(dsSolvenex.ProfileDetail, rwProfileMaster.ProfileKey)
+            tssRecCount.Text = " " + dsSolvenex.ProfileDetail.Rows.Count.ToString + " "
+            If dsSolvenex.ProfileDetail.Rows.Count > 0 Then
                 ' Selecting the first row fires SelectionChanged, which loads that row into the
                 ' editor.
                 dgvProfileDtls.Rows(0).Selected = True
@@ -162,7 +162,7 @@ Public Class frmProfileDetails
         ' Rows are matched by ProfileDtlKey and not by grid position, because the grid order is
         ' set by sorting on Step.
         Dim ProfileDtlKey As Integer = CInt(dgvProfileDtls.SelectedRows(0).Cells("ProfileDtlKeyDataGridViewTextBoxColumn").Value)
-        For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex2.ProfileDetail
+        For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex.ProfileDetail
             If ProfileDtlKey = rw.ProfileDtlKey Then
                 ' The editor keeps a reference to the table row itself, so later changes write
                 ' straight into it.
@@ -462,7 +462,7 @@ Public Class frmProfileDetails
     End Sub
 
     Private Sub CreateDetailRow()
-        rwNewProfileDetail = dsSolvenex2.ProfileDetail.NewProfileDetailRow
+        rwNewProfileDetail = dsSolvenex.ProfileDetail.NewProfileDetailRow
         rwNewProfileDetail.ProfileKey = rwProfileMaster.ProfileKey
         rwNewProfileDetail._Step = CInt(nudStep.Value)
     End Sub
@@ -471,8 +471,8 @@ Public Class frmProfileDetails
         Dim mvarStep As Integer = 0
 
         ' With no rows this returns 0, so the first instruction added gets step 1.
-        If dsSolvenex2.ProfileDetail.Rows.Count > 0 Then
-            For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex2.ProfileDetail
+        If dsSolvenex.ProfileDetail.Rows.Count > 0 Then
+            For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex.ProfileDetail
                 If rw.RowState <> DataRowState.Deleted AndAlso rw._Step > mvarStep Then
                     mvarStep = rw._Step
                 End If
@@ -641,7 +641,7 @@ Public Class frmProfileDetails
             ' Only a row made by Add Instruction is still detached. An edited row already sits in
             ' the table and must not be added a second time.
             If rwNewProfileDetail.RowState = DataRowState.Detached Then
-                dsSolvenex2.ProfileDetail.AddProfileDetailRow(rwNewProfileDetail)
+                dsSolvenex.ProfileDetail.AddProfileDetailRow(rwNewProfileDetail)
             End If
 
             ' Rows are shown in step order. Afterwards the saved step is found again by comparing
@@ -840,7 +840,7 @@ Public Class frmProfileDetails
         Try
             If pType = ResequenceStep.Insert Then
                 ' increment all records >= pNewValue by 1
-                For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex2.ProfileDetail
+                For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex.ProfileDetail
                     ' The new row is still detached here, so only existing rows shift. Inserting
                     ' at 2 into steps 1 to 3 gives 1, 3, 4, and the new row then takes 2.
                     If rw.RowState <> DataRowState.Deleted AndAlso pNewValue <= rw._Step Then
@@ -850,7 +850,7 @@ Public Class frmProfileDetails
                 Next
             ElseIf pType = ResequenceStep.Delete Then
                 ' decrement all records where Step > pOldValue by 1
-                For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex2.ProfileDetail
+                For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex.ProfileDetail
                     ' Reading _Step on a row marked Deleted throws, so those rows are passed over.
                     If rw.RowState <> DataRowState.Deleted Then
                         If pOldValue < rw._Step Then
@@ -861,7 +861,7 @@ Public Class frmProfileDetails
                 Next
             ElseIf pType = ResequenceStep.Update_Decrease Then
                 ' increment all records:  pNewValue <= rw.step And  pOldValue > rw.step
-                For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex2.ProfileDetail
+                For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex.ProfileDetail
                     ' Only rows in the range new value up to but not including old value move down
                     ' the list by one. The edited row sits at the old value and is not counted.
                     If rw.RowState <> DataRowState.Deleted AndAlso (pNewValue <= rw._Step And pOldValue > rw._Step) Then
@@ -870,7 +870,7 @@ Public Class frmProfileDetails
                 Next
             ElseIf pType = ResequenceStep.Update_Increase Then
                 ' decrement all records:  pOldValue < rw.Step  And  pNewValue >= rw.Step
-                For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex2.ProfileDetail
+                For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex.ProfileDetail
                     ' Only rows above the old value and up to the new value move up the list by
                     ' one, which closes the gap the edited row leaves.
                     If rw.RowState <> DataRowState.Deleted AndAlso (pOldValue < rw._Step And pNewValue >= rw._Step) Then
@@ -890,7 +890,7 @@ Public Class frmProfileDetails
         Try
             ' Update sends the added, changed and deleted rows of the table. Reloading afterwards
             ' brings back the rows as stored, renumbered steps included.
-            taProfileDtl1.Update(dsSolvenex2.ProfileDetail)
+            taProfileDtl1.Update(dsSolvenex.ProfileDetail)
             GetDetailRecords()
         Catch ex As Exception
             MsgBox("ProfileDetail.btnSaveList_Click error: " + ex.ToString, MsgBoxStyle.Critical, "Profile Detail Error")
@@ -907,7 +907,7 @@ Public Class frmProfileDetails
                 HideFields()
                 rwNewProfileDetail = Nothing
                 intProfileDtlKey = CInt(dgvProfileDtls.SelectedRows(0).Cells("ProfileDtlKeyDataGridViewTextBoxColumn").Value)
-                For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex2.ProfileDetail
+                For Each rw As dsSolvenexEnvironmentTest.ProfileDetailRow In dsSolvenex.ProfileDetail
                     ' Rows deleted earlier cannot be read, and deleting an unsaved row removes it
                     ' from the table, so the loop stops at the match.
                     If rw.RowState <> DataRowState.Deleted AndAlso intProfileDtlKey = rw.ProfileDtlKey Then

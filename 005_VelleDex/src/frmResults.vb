@@ -3,7 +3,7 @@
 ''' Delete and Exit removes that row and its ResultValveID rows.
 ''' </summary>
 Public Class frmResults
-    Private dsSolvenex4 As New dsSolvenexEnvironmentTest
+    Private dsSolvenex As New dsSolvenexEnvironmentTest
     Private taResultMstr As New dsSolvenexEnvironmentTestTableAdapters.ResultMasterTableAdapter
     Private taResultValveId As New dsSolvenexEnvironmentTestTableAdapters.ResultValveIDTableAdapter
 
@@ -75,8 +75,8 @@ Public Class frmResults
         Try
             ' Continue is enabled only after a Save, so this normally hands the saved row to the
             ' caller.
-            If Me.dsSolvenex4.ResultMaster.Rows.Count = 1 Then
-                Me.mResultMstrRow = Me.dsSolvenex4.ResultMaster.Rows.Item(0)
+            If Me.dsSolvenex.ResultMaster.Rows.Count = 1 Then
+                Me.mResultMstrRow = Me.dsSolvenex.ResultMaster.Rows.Item(0)
             End If
 
             Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -89,7 +89,7 @@ Public Class frmResults
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Try
             'Being it down to use just one row returned from the database to decide whether there are results at this point for this result name and profile key.
-            If Me.dsSolvenex4.ResultMaster.Rows.Count = 1 Then
+            If Me.dsSolvenex.ResultMaster.Rows.Count = 1 Then
                 Dim dtResultValveId As New dsSolvenexEnvironmentTest.ResultValveIDDataTable
                 ' Child ResultValveID rows go first, so none is left pointing at a deleted master
                 ' key.
@@ -105,15 +105,15 @@ Public Class frmResults
                 End If
 
                 'Being it down to just 1 row I delete it here.
-                Dim tmpResultMstrRow As dsSolvenexEnvironmentTest.ResultMasterRow = Me.dsSolvenex4.ResultMaster.Rows.Item(0)
+                Dim tmpResultMstrRow As dsSolvenexEnvironmentTest.ResultMasterRow = Me.dsSolvenex.ResultMaster.Rows.Item(0)
                 ' Deletes only the row whose key the last Save recorded.
                 If tmpResultMstrRow.ResultMstrKey = Me.mResultMstrKey Then
                     tmpResultMstrRow.Delete()
                     tmpResultMstrRow.EndEdit()
 
-                    Call taResultMstr.Update(Me.dsSolvenex4.ResultMaster)
+                    Call taResultMstr.Update(Me.dsSolvenex.ResultMaster)
                 End If
-            ElseIf Me.dsSolvenex4.ResultMaster.Rows.Count > 1 Then
+            ElseIf Me.dsSolvenex.ResultMaster.Rows.Count > 1 Then
                 Dim msgResponse As MsgBoxResult = MsgBox("There were multiple Result Master records found.  Record not deleted.", MsgBoxStyle.OkOnly, Me.Text + " - Error")
                 If msgResponse <> MsgBoxResult.Ok Then
                     Exit Sub
@@ -136,9 +136,9 @@ Public Class frmResults
         Try
             ' Clear only empties the local table; rows from earlier Saves stay in the database,
             ' and only the latest can be deleted here.
-            Me.dsSolvenex4.ResultMaster.Clear()
+            Me.dsSolvenex.ResultMaster.Clear()
 
-            Dim tmpResultMstrRow As dsSolvenexEnvironmentTest.ResultMasterRow = Me.dsSolvenex4.ResultMaster.NewResultMasterRow
+            Dim tmpResultMstrRow As dsSolvenexEnvironmentTest.ResultMasterRow = Me.dsSolvenex.ResultMaster.NewResultMasterRow
             With tmpResultMstrRow
                 ' Date and time parts are not zero-padded: 9:05:03 is written as 9:5:3.
                 .ResultName = Me.txtResultName.Text.Trim + "_" + Now.Year.ToString + "-" + Now.Month.ToString + "-" + Now.Day.ToString + " " + Now.Hour.ToString + ":" + Now.Minute.ToString + ":" + Now.Second.ToString
@@ -151,15 +151,15 @@ Public Class frmResults
                 .EndEdit()
             End With
 
-            Me.dsSolvenex4.ResultMaster.AddResultMasterRow(tmpResultMstrRow)
+            Me.dsSolvenex.ResultMaster.AddResultMasterRow(tmpResultMstrRow)
 
-            Call taResultMstr.Update(Me.dsSolvenex4.ResultMaster)
+            Call taResultMstr.Update(Me.dsSolvenex.ResultMaster)
 
             ' After Clear and one add the table holds one row, so index 0 is the new one.
-            Me.mResultMstrRow = Me.dsSolvenex4.ResultMaster.Rows.Item(0)
+            Me.mResultMstrRow = Me.dsSolvenex.ResultMaster.Rows.Item(0)
 
             'Enable the continue button if only 1 record is returned.
-            If Me.dsSolvenex4.ResultMaster.Rows.Count = 1 Then
+            If Me.dsSolvenex.ResultMaster.Rows.Count = 1 Then
                 ' The key is read after Update, so it relies on the insert writing the new key
                 ' back into this row.
                 Me.mResultMstrKey = Me.mResultMstrRow.ResultMstrKey

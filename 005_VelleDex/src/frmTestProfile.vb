@@ -942,17 +942,17 @@ Public Class frmTestProfile
     ''' </summary>
     Private Sub DeleteProfileValveTestDtl(ByVal pProfileKey As Integer)
         Try
-            Dim pVritleTestDtl As New dsSolvenexEnvironmentTest.ProfileValveTestDtlDataTable
+            Dim pValveTestDtl As New dsSolvenexEnvironmentTest.ProfileValveTestDtlDataTable
 
-            taProfileValveTest.FillByProfileKey(pVritleTestDtl, pProfileKey)
+            taProfileValveTest.FillByProfileKey(pValveTestDtl, pProfileKey)
 
-            If pVritleTestDtl.Rows.Count > 0 Then
-                For Each r As dsSolvenexEnvironmentTest.ProfileValveTestDtlRow In pVritleTestDtl
+            If pValveTestDtl.Rows.Count > 0 Then
+                For Each r As dsSolvenexEnvironmentTest.ProfileValveTestDtlRow In pValveTestDtl
                     r.Delete()
                     r.EndEdit()
                 Next
 
-                taProfileValveTest.Update(pVritleTestDtl)
+                taProfileValveTest.Update(pValveTestDtl)
             End If
         Catch ex As Exception
             RenleTro.Logger.AppLogger.LogMsgUncond(RenleTro.Logger.LogLevel.Error, "frmTestProfile.DeleteProfileValveTestDtl:  {0}", ex.ToString)

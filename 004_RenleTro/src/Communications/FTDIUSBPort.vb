@@ -89,12 +89,12 @@ Public Class FTDIUSBPort
     Public Shared Function Reload(ByVal VIDPID As UInteger, _
      Optional ByRef StatusCode As FTDI.StatusCode = FTDI.StatusCode.OTHER_ERROR _
     ) As Boolean
-        Dim LocalUInt16 As UInt16
+        Dim PID As UInt16
 
         Dim VID As UInt16 = VIDPID >> 16
-        LocalUInt16 = VIDPID And &HFFFFUL
+        PID = VIDPID And &HFFFFUL
 
-        Return Reload(VID, LocalUInt16, StatusCode)
+        Return Reload(VID, PID, StatusCode)
 
     End Function
 
@@ -351,7 +351,7 @@ Public Class FTDIUSBPort
     Public Function Read(ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer) As Integer
 
         Dim numBytes As UInteger = 0
-        Dim passedBytes As UInteger
+        Dim BytesAvailable As UInteger
         Dim numBytesRead As UInteger
 
         If (Not Me.IsConnected) Then Throw New InvalidOperationException("Port_not_open")
@@ -360,10 +360,10 @@ Public Class FTDIUSBPort
         If (count < 0) Then Throw New ArgumentOutOfRangeException("count", "ArgumentOutOfRange_NeedNonNegNumRequired")
         If ((buffer.Length - offset) < count) Then Throw New ArgumentException("Argument_InvalidOffLen")
 
-        mFTDIStatus = mFTDI.GetRxBytesAvailable(passedBytes)
+        mFTDIStatus = mFTDI.GetRxBytesAvailable(BytesAvailable)
 
-        If (passedBytes >= 1) Then
-            numBytes = Math.Min(passedBytes, CUInt(count))
+        If (BytesAvailable >= 1) Then
+            numBytes = Math.Min(BytesAvailable, CUInt(count))
             Dim tmpBuffer(numBytes - 1) As Byte
 
             mFTDIStatus = mFTDI.Read(tmpBuffer, numBytes, numBytesRead)
