@@ -493,17 +493,13 @@ Public Class WatchportHComm
         ''' For example, 100 C gives 212 F.
         ''' </summary>
         Public Shared Function ConvertCtoF(ByVal TempC As Double) As Double
-            Dim Result As Double = 0.0
-            Result = (TempC * 9 / 5) + 32
-            Return Result
+            Return (TempC * 9 / 5) + 32
         End Function
         ''' <summary>
         ''' For example, 212 F gives 100 C.
         ''' </summary>
         Public Shared Function ConvertFtoC(ByVal TempF As Double) As Double
-            Dim Result As Double = 0.0
-            Result = (TempF - 32) * 5 / 9
-            Return Result
+            Return (TempF - 32) * 5 / 9
         End Function
 
 

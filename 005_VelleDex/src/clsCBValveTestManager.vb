@@ -327,7 +327,6 @@ Public Class clsCBValveTestManager
     ''' <remarks></remarks>
     Public Shared Sub GetValveList()
         Try
-            Dim Ev As New CtrlEvent(CtrlEventId.FindValves)
 
             mEventQueue.Enqueue(New CtrlEvent(CtrlEventId.FindValves))
         Catch ex As Exception
@@ -1016,7 +1015,6 @@ Public Class clsCBValveTestManager
         Try
 
             AppLogger.LogMsg(LogLevel.Trace, "ClsCBValveTestManager.mCBSerialPort_LineRX DataRecvd={0}", LineRecvd)
-            Dim Ev As New CtrlEvent(CtrlEventId.ReceiveCanBusData, LineRecvd)
             AppLogger.LogMsg(LogLevel.Trace, "ClsCBValveTestManager.mCBSerialPort_LineRX Send Event")
             SendEvent(CtrlEventId.ReceiveCanBusData, LineRecvd)
 

@@ -345,7 +345,6 @@ Public Class clsEnvironmentManager
         Dim RecType As String
         Dim RecDesc As String = ""
         Dim RecDesc1 As String
-        Dim RecDesc2 As String
         Dim RecDesc3 As String
 
         Try
@@ -537,8 +536,6 @@ Public Class clsEnvironmentManager
                     WriteResultDtlRec(RecDesc1)
 
                 Case CtrlEventId.MaxTimeOut
-                    RecDesc2 = ""
-                    If Not Ev.Data Is Nothing Then RecDesc2 = Ev.Data
                     mrwCurrentProfileDtl.Description = "Shutdown-MaxTimeOut"
                     RecType = "Env-MaxTimeOut"
                     RaiseEvent EnvironmentStepChange(mrwCurrentProfileDtl)
@@ -1101,7 +1098,6 @@ Public Class clsEnvironmentManager
     Private Sub WriteResultDtlRec(Optional ByVal pRecType As String = "Environment")
         Try
             AppLogger.LogMsg(LogLevel.DEBUG, "clsEnvironmentManager.WriteTestResultRec: ")
-            Dim ctr As Integer = 0
             dsSolvenex.ResultDetail.Clear()
             Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow = dsSolvenex.ResultDetail.NewResultDetailRow
             With rwResultDtl
@@ -1117,7 +1113,7 @@ Public Class clsEnvironmentManager
             End With
             dsSolvenex.ResultDetail.AddResultDetailRow(rwResultDtl)
             AppLogger.LogMsg(LogLevel.DEBUG, "clsEnvironmentManager.WriteTestResultRec: ")
-            ctr = taResultDtl.Update(dsSolvenex.ResultDetail)
+            taResultDtl.Update(dsSolvenex.ResultDetail)
             taResultDtl.Connection.Close()
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.ERR, "clsEnvironmentManager.WriteResultDtlRec: Exception:" & ex.ToString)
@@ -1126,7 +1122,6 @@ Public Class clsEnvironmentManager
 
     Private Sub WriteResultDtlRec(ByVal pRecType As String, ByVal pRecDesc As String)
         Try
-            Dim ctr As Integer = 0
             dsSolvenex.ResultDetail.Clear()
             Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow = dsSolvenex.ResultDetail.NewResultDetailRow
             With rwResultDtl
@@ -1141,7 +1136,7 @@ Public Class clsEnvironmentManager
                 .EndEdit()
             End With
             dsSolvenex.ResultDetail.AddResultDetailRow(rwResultDtl)
-            ctr = taResultDtl.Update(dsSolvenex.ResultDetail)
+            taResultDtl.Update(dsSolvenex.ResultDetail)
             taResultDtl.Connection.Close()
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.ERR, "clsEnvironmentManager.WriteTestResultRec: Exception:" & ex.ToString)
@@ -1155,7 +1150,6 @@ Public Class clsEnvironmentManager
     Private Sub WriteThermalCoupleResults(ByVal pTCTemperature() As Double)
 
         Try
-            Dim ctr As Integer = 0
             Dim Ch_ctr As Integer = 0
             Dim VldID As String = ""
             Dim VldDesc As String = ""
@@ -1200,7 +1194,7 @@ Public Class clsEnvironmentManager
                 VldID = ""
                 VldDesc = ""
             Next
-            ctr = taResultDtl.Update(dsSolvenex.ResultDetail)
+            taResultDtl.Update(dsSolvenex.ResultDetail)
             taResultDtl.Connection.Close()
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.ERR, "clsEnvironmentManagerWriteThermalCoupleResults: Exception:" & ex.ToString)

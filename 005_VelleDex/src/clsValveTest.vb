@@ -831,7 +831,6 @@ Public Class clsValveTest
     Public Sub vtWriteTestResultRec()
         Try
             AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.vtWriteTestResultRec: Record Type=" & Me.RecordType)
-            Dim numRows As Integer = 0
             Dim htrRow As dsSolvenexEnvironmentTest.ResultDetailRow
             Dim tspValveRespTime As TimeSpan
 
@@ -881,7 +880,7 @@ Public Class clsValveTest
             If Me.tblResltDtl.Rows.Count > 0 Then
                 Me.tarsltdtl.Connection.Close()
                 ' Update opens a closed connection itself and closes it again afterwards.
-                numRows = tarsltdtl.Update(Me.tblResltDtl)
+                tarsltdtl.Update(Me.tblResltDtl)
             End If
 
         Catch ex As Exception
@@ -898,7 +897,6 @@ Public Class clsValveTest
     Public Sub vtWriteTestResultRec(pValveNbr As Integer)
         Try
             AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.vtWriteTestResultRec: Record Type=" & Me.RecordType)
-            Dim numRows As Integer = 0
             Dim htrRow As dsSolvenexEnvironmentTest.ResultDetailRow
             Dim tspValveRespTime As TimeSpan
 
@@ -952,7 +950,7 @@ Public Class clsValveTest
             Next mclsValve
 
             If tblResltDtl.Rows.Count > 0 Then
-                numRows = tarsltdtl.Update(Me.tblResltDtl)
+                tarsltdtl.Update(Me.tblResltDtl)
             End If
 
         Catch ex As Exception

@@ -656,7 +656,6 @@ Public Class clsValveTestManager : Inherits ThreadManager
                 Dim dtblDtl As New ResultDetailDataTable
 
                 AppLogger.LogMsg(LogLevel.Debug, "clsValveTestManager.WriteTestResultRec: Record Type= ShuttingDown")
-                Dim jnk As Integer = 0
 
                 Dim rwResDtl As ResultDetailRow = dtblDtl.NewResultDetailRow()
                 With rwResDtl
@@ -697,7 +696,7 @@ Public Class clsValveTestManager : Inherits ThreadManager
                 End With
 
                 dtblDtl.AddResultDetailRow(rwResDtl)
-                jnk = taTestResultDtl.Update(dtblDtl)
+                taTestResultDtl.Update(dtblDtl)
 
                 taTestResultDtl.Connection.Close()
 
@@ -715,8 +714,6 @@ Public Class clsValveTestManager : Inherits ThreadManager
 
         Try
             AppLogger.LogMsgUncond(LogLevel.Debug, "clsValveTestManager.WriteTestResultRec: Record Type=VCT-Stopped pShutType=" & pShutType)
-
-            Dim jnk As Integer = 0
 
             ' dsSolvenex is reused across calls; clearing it keeps Update from resending rows
             ' from an earlier call.
@@ -740,7 +737,7 @@ Public Class clsValveTestManager : Inherits ThreadManager
             End With
 
             dsSolvenex.ResultDetail.AddResultDetailRow(rwResDtl)
-            jnk = taTestResultDtl.Update(dsSolvenex.ResultDetail)
+            taTestResultDtl.Update(dsSolvenex.ResultDetail)
 
 
             taTestResultDtl.Connection.Close()

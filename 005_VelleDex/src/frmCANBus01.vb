@@ -479,7 +479,7 @@ Public Class frmCANBus01
 
             'Get the Original Address
             If (lvCANBusValves.SelectedItems.Count = 1) Then
-                strOrgAddr = lvCANBusValves.SelectedItems.Item(0).SubItems(0).Text.ToString
+                strOrgAddr = lvCANBusValves.SelectedItems.Item(0).SubItems(0).Text
 
             Else
                 'No Valve Selected to change
@@ -490,7 +490,7 @@ Public Class frmCANBus01
             For Each lvis As ListViewItem In lvCANBusValves.Items
                 ' This compares each listed address with the new one, so the valve's own address
                 ' also counts as taken.
-                If lvis.SubItems(0).Text.ToString = strNewAddr Then
+                If lvis.SubItems(0).Text = strNewAddr Then
                     BigMessageBox.Show("This address already exists.  Select a different address", "Duplicate Address", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions))
                     'Setr focus to the change and exit
                     nudNewAddr.Focus()

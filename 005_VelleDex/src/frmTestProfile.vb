@@ -673,7 +673,7 @@ Public Class frmTestProfile
                         taProfileMaster.Update(dsSolvenex.ProfileMaster)
                     ElseIf DBAction = DataBaseAction.Update Then
                         rwSelected.EndEdit()
-                        taProfileMaster.Update(CType(rwSelected, DataRow))
+                        taProfileMaster.Update(rwSelected)
                     ElseIf DBAction = DataBaseAction.Delete Then
                         rwSelected.EndEdit()
                         taProfileMaster.Update(dsSolvenex.ProfileMaster)
