@@ -8,7 +8,6 @@ Imports VelleDex.dsSolvenexEnvironmentTestTableAdapters
 ''' CAN-bus valve jobs through frmCANBus01, frmCanBusCmdMnt, frmCanBusTestDtl, frmCanBusManualCmds and
 ''' clsCBValveTestManager against the running stand-ins: the SQL Server stand-in and the CAN adapter
 ''' stand-in on run/com9 (My.Settings.SerialComPort "com9", valves 01..03 = SN10001..SN10003).
-''' Tests that open the CAN port must run under flock /tmp/h/gui.lock.
 ''' </summary>
 Public Class CanBusTests
     Implements IDisposable
@@ -27,7 +26,7 @@ Public Class CanBusTests
     End Sub
 
     Private Shared Function Tag() As String
-        Return "H10T " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Return "CAN-" & Guid.NewGuid().ToString("N").Substring(0, 8)
     End Function
 
     ''' <summary>Calls a form's private event handler as a click would.</summary>

@@ -8,8 +8,7 @@ Imports VelleDex.dsSolvenexEnvironmentTestTableAdapters
 ''' <summary>
 ''' A Regular test (environment steps and valve cycling) and the parts it rests on, against the
 ''' stand-ins: the SQL Server stand-in and the device stand-ins (IO board on 14220, pressure sensor
-''' through the FTDI stand-in, Watchport on its pty). They open the shared devices: run under
-''' flock /tmp/h/gui.lock.
+''' through the FTDI stand-in, Watchport on its pty).
 ''' </summary>
 Public Class RegularTestTests
 
@@ -45,10 +44,10 @@ Public Class RegularTestTests
     Public Sub FrmMain_StartTest_RunsStepsAndValveCycles_WritesResultDetail()
         ' Profile: one timed heating step (repeated, CycleCount -1), 2 valves with Open verification,
         ' 1 s open / 1 s close, 2 cycles; the valve cycles end the test.
-        Dim name = "H9 T-" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim name = "REG-T-" & Guid.NewGuid().ToString("N").Substring(0, 8)
         Dim taPM As New ProfileMasterTableAdapter() : taPM.Connection.ConnectionString = CS
         Dim pm As New dsSolvenexEnvironmentTest.ProfileMasterDataTable()
-        pm.AddProfileMasterRow(name, Now, "h9", -1, -1, 2, "", Now, "Seconds", 1, "Active", 2, "Minutes", "Valve Test Cycles", "Regular")
+        pm.AddProfileMasterRow(name, Now, "regular test", -1, -1, 2, "", Now, "Seconds", 1, "Active", 2, "Minutes", "Valve Test Cycles", "Regular")
         taPM.Update(pm)
         pm.Clear() : taPM.Fill(pm)
         Dim key = pm.Single(Function(r) r.ProfileName = name).ProfileKey
@@ -127,10 +126,10 @@ Public Class RegularTestTests
 
     <Fact>
     Public Sub EnvironmentManager_AdjustSteps_HeatOnUntilTargetInEachStep()
-        Dim name = "H9 E-" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim name = "REG-E-" & Guid.NewGuid().ToString("N").Substring(0, 8)
         Dim taPM As New ProfileMasterTableAdapter() : taPM.Connection.ConnectionString = CS
         Dim pm As New dsSolvenexEnvironmentTest.ProfileMasterDataTable()
-        pm.AddProfileMasterRow(name, Now, "h9", -1, 1, 0, "", Now, "Minutes", 60, "Incomplete", -1, "Minutes", "Environment Cycles", "Regular")
+        pm.AddProfileMasterRow(name, Now, "environment test", -1, 1, 0, "", Now, "Minutes", 60, "Incomplete", -1, "Minutes", "Environment Cycles", "Regular")
         taPM.Update(pm)
         pm.Clear() : taPM.Fill(pm)
         Dim prof = pm.Single(Function(r) r.ProfileName = name)
@@ -169,10 +168,10 @@ Public Class RegularTestTests
     Public Sub EnvironmentManager_TestCompleteWhileStepsCompleteOnEntry_EndsWithOutputsOff()
         ' Cooling disabled (App.config): at 85 F and 45 % both steps are satisfied on entry, so the
         ' repeating profile queues StepComplete after StepComplete without pause.
-        Dim name = "H13-" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim name = "REG-TC-" & Guid.NewGuid().ToString("N").Substring(0, 8)
         Dim taPM As New ProfileMasterTableAdapter() : taPM.Connection.ConnectionString = CS
         Dim pm As New dsSolvenexEnvironmentTest.ProfileMasterDataTable()
-        pm.AddProfileMasterRow(name, Now, "h13", -1, -1, 0, "", Now, "Minutes", 60, "Incomplete", 3, "Minutes", "Valve Test Cycles", "Regular")
+        pm.AddProfileMasterRow(name, Now, "test complete", -1, -1, 0, "", Now, "Minutes", 60, "Incomplete", 3, "Minutes", "Valve Test Cycles", "Regular")
         taPM.Update(pm)
         pm.Clear() : taPM.Fill(pm)
         Dim prof = pm.Single(Function(r) r.ProfileName = name)
@@ -237,7 +236,7 @@ Public Class RegularTestTests
 
     <Fact>
     Public Sub ValveTest_OpenVerification_FeedbackPasses_SilentValveFailsOnTimeout()
-        Dim key = NewResultMaster("H9 VT-" & Guid.NewGuid().ToString("N").Substring(0, 8), 0)
+        Dim key = NewResultMaster("REG-VT-" & Guid.NewGuid().ToString("N").Substring(0, 8), 0)
         Dim dtl As New dsSolvenexEnvironmentTest.ProfileValveTestDtlDataTable()
         Dim r0 = dtl.AddProfileValveTestDtlRow(0, 0, "Open", 1, 1, "Seconds", 1, "Seconds", 0, "Seconds", Now, 0, 4, 1)
         Dim r1 = dtl.AddProfileValveTestDtlRow(0, 1, "Open", 1, 1, "Seconds", 1, "Seconds", 0, "Seconds", Now, 1, 5, 1)

@@ -5,7 +5,7 @@ Imports VelleDex.dsSolvenexEnvironmentTestTableAdapters
 
 ''' <summary>
 ''' The program's own start (My.MyApplication, main form frmMain) under Xvfb against the stand-ins.
-''' It opens the sensor ports and the IO board: run it under flock /tmp/h/gui.lock.
+''' It opens the sensor ports and the IO board.
 ''' </summary>
 Public Class StartTests
 

@@ -49,19 +49,19 @@ Module Program
         For i As Integer = 0 To args.Length - 2 Step 2
             opt(args(i).TrimStart("-"c)) = args(i + 1)
         Next
-        HeatPin = CInt(Get1(opt, "heat", "8"))
-        CoolPin = CInt(Get1(opt, "cool", "7"))
-        MistPin = CInt(Get1(opt, "mist", "9"))
-        For Each pair As String In Get1(opt, "feedback", "").Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
+        HeatPin = CInt(OptionOrDefault(opt, "heat", "8"))
+        CoolPin = CInt(OptionOrDefault(opt, "cool", "7"))
+        MistPin = CInt(OptionOrDefault(opt, "mist", "9"))
+        For Each pair As String In OptionOrDefault(opt, "feedback", "").Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
             Dim pf As String() = pair.Split("="c)
             FeedbackPin(CInt(pf(0))) = CInt(pf(1))
         Next
-        For v As Integer = 1 To CInt(Get1(opt, "valves", "3"))
+        For v As Integer = 1 To CInt(OptionOrDefault(opt, "valves", "3"))
             Valves.Add(New CanValve With {.Address = v.ToString("00"), .Serial = "SN" & (10000 + v).ToString(Inv)})
         Next
 
-        StartThread(Sub() DioServer(CInt(Get1(opt, "dio-port", "14220"))))
-        StartThread(Sub() PressureServer(CInt(Get1(opt, "pressure-port", "14221"))))
+        StartThread(Sub() DioServer(CInt(OptionOrDefault(opt, "dio-port", "14220"))))
+        StartThread(Sub() PressureServer(CInt(OptionOrDefault(opt, "pressure-port", "14221"))))
         If opt.ContainsKey("watchport") Then StartThread(Sub() SerialDevice(opt("watchport"), "Watchport", AddressOf WatchportReply))
         If opt.ContainsKey("can") Then StartThread(Sub() SerialDevice(opt("can"), "CAN", AddressOf CanReply))
         Log("Devices: heat pin {0}, cool pin {1}, mist pin {2}, {3} CAN valves", HeatPin, CoolPin, MistPin, Valves.Count)
@@ -73,7 +73,7 @@ Module Program
         Loop
     End Sub
 
-    Private Function Get1(ByVal opt As Dictionary(Of String, String), ByVal key As String, ByVal dflt As String) As String
+    Private Function OptionOrDefault(ByVal opt As Dictionary(Of String, String), ByVal key As String, ByVal dflt As String) As String
         Return If(opt.ContainsKey(key), opt(key), dflt)
     End Function
 

@@ -249,7 +249,7 @@ Public Class FTDI
     End Function
 
     ''' <summary>
-    ''' Waits up to the read timeout (SetTimeouts; 0 = forever, as in D2XX) for Count bytes, then
+    ''' Waits up to the read timeout (SetTimeouts; 0 = forever, as in D2XX) for NumBytesToRead bytes, then
     ''' returns what has arrived.
     ''' </summary>
     Public Function Read(ByVal DataBuffer() As Byte, ByVal NumBytesToRead As UInteger, ByRef NumBytesRead As UInteger) As StatusCode

@@ -64,11 +64,9 @@ Namespace Omega.Daq
 
     Public Class Channel
         Friend Number As Integer
-        Friend Configuration As ChannelConfiguration
 
         Public Sub New(ByVal number As Integer, ByVal configuration As ChannelConfiguration)
             Me.Number = number
-            Me.Configuration = configuration
         End Sub
     End Class
 

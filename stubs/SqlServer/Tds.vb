@@ -70,12 +70,12 @@ Public Class TdsConnection
         ' options: VERSION(6) ENCRYPTION(1) INSTOPT(1) THREADID(0) MARS(1)
         Dim opts As Byte()() = {New Byte() {11, 0, &HB, &HB8, 0, 0}, New Byte() {2}, New Byte() {0}, New Byte() {}, New Byte() {If(mars, CByte(1), CByte(0))}}
         Dim ms As New MemoryStream
-        Dim off2 As Integer = opts.Length * 5 + 1
+        Dim dataOffset As Integer = opts.Length * 5 + 1
         For t As Integer = 0 To opts.Length - 1
             ms.WriteByte(CByte(t))
-            ms.WriteByte(CByte(off2 >> 8)) : ms.WriteByte(CByte(off2 And &HFF))
+            ms.WriteByte(CByte(dataOffset >> 8)) : ms.WriteByte(CByte(dataOffset And &HFF))
             ms.WriteByte(0) : ms.WriteByte(CByte(opts(t).Length))
-            off2 += opts(t).Length
+            dataOffset += opts(t).Length
         Next
         ms.WriteByte(&HFF)
         For Each o As Byte() In opts
@@ -269,7 +269,7 @@ End Class
 ''' <summary>The TDS conversation of one session: login, then batches and RPCs, each answered with tokens.</summary>
 Friend Class TdsSession
 
-    Private Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}   ' SQL_Latin1_General_CP1_CI_AS
+    Friend Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}   ' SQL_Latin1_General_CP1_CI_AS
     Private ReadOnly mConn As TdsConnection
     Private ReadOnly mCh As Channel
 
@@ -353,7 +353,7 @@ Friend Class TdsSession
     ''' which is also the login's default database (else error 4060).
     ''' </summary>
     Private Sub Login(data As Byte(), tb As TokenBuffer)
-        Dim size As Integer = BitConverter.ToInt32(data, 8)
+        Dim packetSize As Integer = BitConverter.ToInt32(data, 8)
         Dim user As String = LoginField(data, 40)
         ' LOGIN7 obfuscates the password: each byte had its nibbles swapped and was then XORed with A5.
         Dim pw(BitConverter.ToUInt16(data, 46) * 2 - 1) As Byte
@@ -385,9 +385,9 @@ Friend Class TdsSession
         tb.EnvChange(1, dbName, "master")
         tb.EnvChangeCollation(Collation)
         tb.LoginAck()
-        If size >= 512 AndAlso size <= 32767 Then
-            tb.EnvChange(4, size.ToString(), mConn.PacketSize.ToString())
-            mConn.PacketSize = size
+        If packetSize >= 512 AndAlso packetSize <= 32767 Then
+            tb.EnvChange(4, packetSize.ToString(), mConn.PacketSize.ToString())
+            mConn.PacketSize = packetSize
         End If
         tb.Done(&HFD, 0, 0, 0)
     End Sub
@@ -560,7 +560,7 @@ Friend Class WireType
                 w.Write(CByte(Size)) : w.Write(Precision) : w.Write(Scale)
             Case &HE7
                 w.Write(If(Size < 0, CUShort(&HFFFF), CUShort(Size)))
-                w.Write(New Byte() {&H9, &H4, &HD0, &H0, &H34})
+                w.Write(TdsSession.Collation)
             Case Else
                 w.Write(CByte(Size))
         End Select
