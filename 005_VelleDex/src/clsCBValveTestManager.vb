@@ -1035,18 +1035,18 @@ Public Class clsCBValveTestManager
             If ValveList IsNot Nothing Then
                 If ValveList.Count > 0 Then
                     For Each CBValve As clsCanBusValve In ValveList
-                        Dim tmpMaxRunTime As Integer = -1
+                        Dim stopTestLimit As Integer = -1
                         With CBValve
                             If mrwProfileMaster.StopTestOn.ToUpper = "VALVE TEST CYCLES" Then
-                                tmpMaxRunTime = mrwProfileMaster.ValveTestCount
+                                stopTestLimit = mrwProfileMaster.ValveTestCount
                             ElseIf mrwProfileMaster.MaxTimeUOM = "Hours" Then
-                                tmpMaxRunTime = mrwProfileMaster.MaxRunTime * 60
+                                stopTestLimit = mrwProfileMaster.MaxRunTime * 60
                             ElseIf mrwProfileMaster.MaxTimeUOM = "Days" Then
-                                tmpMaxRunTime = mrwProfileMaster.MaxRunTime * 60 * 24
+                                stopTestLimit = mrwProfileMaster.MaxRunTime * 60 * 24
                             Else
-                                tmpMaxRunTime = mrwProfileMaster.MaxRunTime
+                                stopTestLimit = mrwProfileMaster.MaxRunTime
                             End If
-                            CBValve.InitValve(mrwProfileMaster.StopTestOn, tmpMaxRunTime, mrwResultMaster.ResultMstrKey)
+                            CBValve.InitValve(mrwProfileMaster.StopTestOn, stopTestLimit, mrwResultMaster.ResultMstrKey)
 
                             ' Every valve gets the same command list instance.
                             .CommandList = mCANBusCommandList

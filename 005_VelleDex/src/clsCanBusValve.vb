@@ -616,7 +616,7 @@ Public Class clsCanBusValve
     ''' <remarks>
     ''' </remarks>
     Private Sub HandleLogResult(ByVal pValveID As String, ByVal pSuccess As Boolean, ByVal pRetrnRslt As String, Optional ByVal DescriptOvrRide As String = "")
-        Dim picsDescription As String
+        Dim sDescription As String
         Dim psDescriptonFrmt As String
         Dim ts As TimeSpan
         Dim enRsl As TestResult
@@ -628,20 +628,20 @@ Public Class clsCanBusValve
             psDescriptonFrmt = mCurrentCmd.mCommandCode & "{0}"
             '   add its time and test results value to the test results DB table
 
-            picsDescription = String.Empty
+            sDescription = String.Empty
             ' A non-empty override replaces the whole description, including the command code.
             ' pRetrnRslt must not be Nothing, because Trim is called on it below.
             If DescriptOvrRide <> "" Then
-                picsDescription = DescriptOvrRide
+                sDescription = DescriptOvrRide
             Else
                 If pRetrnRslt.Trim <> "" Then
                     ' The command code is used as the format string, so it must not contain { or
                     ' }. If it did, String.Format would throw and no row would be logged. For
                     ' example, code MOVE_TO_POSITION with result OK gives "MOVE_TO_POSITION;
                     ' Result = OK".
-                    picsDescription = String.Format(psDescriptonFrmt, "; Result = " & pRetrnRslt)
+                    sDescription = String.Format(psDescriptonFrmt, "; Result = " & pRetrnRslt)
                 Else
-                    picsDescription = String.Format(psDescriptonFrmt, String.Empty)
+                    sDescription = String.Format(psDescriptonFrmt, String.Empty)
                 End If
             End If
 
@@ -663,7 +663,7 @@ Public Class clsCanBusValve
             mRwDtlRslt.RecordType = "CB Log Cmd Result"
             ' The time is stored as seconds with a fraction, so 2500 ms gives 2.5.
             mRwDtlRslt.ValveResponseTime = ts.TotalMilliseconds / 1000   '       ValveResponseTime = millionseconds  divide by 1000 milliseconds = 1 second
-            mRwDtlRslt.Description = picsDescription
+            mRwDtlRslt.Description = sDescription
             mRwDtlRslt.TimeStamp = Now
             mRwDtlRslt.EndEdit()
             ' log this result to the Result/ServiceHistory (ResultDetail) DB table via the test manager class

@@ -224,8 +224,8 @@ Public Class clsEnvironmentManager
         Get
             Return mrwProfileMstr
         End Get
-        Set(ByVal pprwProfileMstr As dsSolvenexEnvironmentTest.ProfileMasterRow)
-            mrwProfileMstr = pprwProfileMstr
+        Set(ByVal value As dsSolvenexEnvironmentTest.ProfileMasterRow)
+            mrwProfileMstr = value
         End Set
     End Property
 
@@ -345,7 +345,7 @@ Public Class clsEnvironmentManager
         Dim RecType As String
         Dim RecDesc As String = ""
         Dim RecDesc1 As String
-        Dim RecDesc3 As String
+        Dim ShutdownReason As String
 
         Try
             'Select action
@@ -541,8 +541,8 @@ Public Class clsEnvironmentManager
                     RaiseEvent EnvironmentStepChange(mrwCurrentProfileDtl)
 
                 Case CtrlEventId.ShutDownTest
-                    RecDesc3 = ""
-                    If Not Ev.Data Is Nothing Then RecDesc3 = Ev.Data
+                    ShutdownReason = ""
+                    If Not Ev.Data Is Nothing Then ShutdownReason = Ev.Data
                     'Shutdown all heating, cooling, and mist due to user shutdown
                     If MistIsOn Then RaiseEvent MistOnOff(mMistOutputPin, False)
                     If HeatIsOn Then RaiseEvent HeatOnOff(mHeatOutputPin, False)
@@ -553,10 +553,10 @@ Public Class clsEnvironmentManager
                     RecType = "Env-UserShutdown"
                     ' Any other reason, including the default empty string from
                     ' ShutDownEnvironment, is reported as a user shutdown.
-                    If RecDesc3 = "Shutdown-MaxTimeOut" Then
+                    If ShutdownReason = "Shutdown-MaxTimeOut" Then
                         mrwCurrentProfileDtl.Description = "Shutdown-MaxTimeOut"
                         RecType = "Env-MaxTimeOut"
-                    ElseIf RecDesc3 = "Shutdown-MaxErrors" Then
+                    ElseIf ShutdownReason = "Shutdown-MaxErrors" Then
                         mrwCurrentProfileDtl.Description = "Shutdown-Maximum Errors"
                         RecType = "Env-MaxErrors"
                     End If

@@ -831,14 +831,14 @@ Public Class clsValveTest
     Public Sub vtWriteTestResultRec()
         Try
             AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.vtWriteTestResultRec: Record Type=" & Me.RecordType)
-            Dim htrRow As dsSolvenexEnvironmentTest.ResultDetailRow
+            Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow
             Dim tspValveRespTime As TimeSpan
 
             ' Cleared so the Update below inserts only this new row, not rows already written.
             tblResltDtl.Clear()
 
-            htrRow = Me.tblResltDtl.NewResultDetailRow
-            With htrRow
+            rwResultDtl = Me.tblResltDtl.NewResultDetailRow
+            With rwResultDtl
                 If IsNothing(Me.mResultMstrKey) Then AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.vtWriteTestResultRec: mResultMstrKey is null")
                 .ResultMstrKey = Me.mResultMstrKey
                 .ProfileStep = Me.rwProfileDetl._Step
@@ -875,7 +875,7 @@ Public Class clsValveTest
                 .TimeStamp = Now
                 .EndEdit()
             End With
-            Me.tblResltDtl.AddResultDetailRow(htrRow)
+            Me.tblResltDtl.AddResultDetailRow(rwResultDtl)
 
             If Me.tblResltDtl.Rows.Count > 0 Then
                 Me.tarsltdtl.Connection.Close()
@@ -897,7 +897,7 @@ Public Class clsValveTest
     Public Sub vtWriteTestResultRec(pValveNbr As Integer)
         Try
             AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.vtWriteTestResultRec: Record Type=" & Me.RecordType)
-            Dim htrRow As dsSolvenexEnvironmentTest.ResultDetailRow
+            Dim rwResultDtl As dsSolvenexEnvironmentTest.ResultDetailRow
             Dim tspValveRespTime As TimeSpan
 
             tblResltDtl.Clear()
@@ -905,10 +905,10 @@ Public Class clsValveTest
             ' One row is shared across the loop. ValveNbr must be unique in the group, because a
             ' second match adds the same row again, which throws and is only logged, so nothing is
             ' written.
-            htrRow = Me.tblResltDtl.NewResultDetailRow
+            rwResultDtl = Me.tblResltDtl.NewResultDetailRow
             For Each mclsValve As clsValve In Me.ValvesInGroup
                 If pValveNbr = mclsValve.ValveNbr Then
-                    With htrRow
+                    With rwResultDtl
                         If IsNothing(Me.mResultMstrKey) Then AppLogger.LogMsg(LogLevel.Debug, "clsValveTest.vtWriteTestResultRec: mResultMstrKey is null")
                         .ResultMstrKey = Me.mResultMstrKey
                         .ProfileStep = Me.rwProfileDetl._Step
@@ -945,7 +945,7 @@ Public Class clsValveTest
                         .TimeStamp = Now
                         .EndEdit()
                     End With
-                    Me.tblResltDtl.AddResultDetailRow(htrRow)
+                    Me.tblResltDtl.AddResultDetailRow(rwResultDtl)
                 End If
             Next mclsValve
 

@@ -285,9 +285,9 @@ Public Class clsValveTestManager : Inherits ThreadManager
     Public mRWTestValveDtl As ProfileValveTestDtlRow
     Public ProfileDtl_LastStep As Integer
 
-    Public Sub SetValvTestDetl(ByVal rw1 As ProfileValveTestDtlRow)
+    Public Sub SetValvTestDetl(ByVal prwTestValveDtl As ProfileValveTestDtlRow)
 
-        mRWTestValveDtl = rw1
+        mRWTestValveDtl = prwTestValveDtl
 
     End Sub
     Public Sub TestComplete()
@@ -606,16 +606,16 @@ Public Class clsValveTestManager : Inherits ThreadManager
             ' TestComplete is queued only once every valve test in ValveList reports Completed;
             ' earlier finishers wait for the rest.
             If TestAllComplete Then
-                Dim pTestStatusFlg As Boolean = True
+                Dim allTestsComplete As Boolean = True
                 For Each vtl As clsValveTest In ValveList
                     If vtl.ValveTestStat <> Status.Completed Then
-                        pTestStatusFlg = False
+                        allTestsComplete = False
 
                     End If
 
                 Next
 
-                If pTestStatusFlg = True Then
+                If allTestsComplete = True Then
                     mEventQueue.Enqueue(New CtrlEvent(CtrlEventId.TestComplete))
                 End If
 

@@ -350,7 +350,7 @@ Partial Public Class frmMain
 
     Private Sub mDigIOctrl_InputChanged(ByVal InputChg As InputChange)
         Try
-            Dim CurrentResult As String = "OPEN"
+            Dim VerifyType As String = "OPEN"
             Dim CurrentSetting As Integer
 
             If Me.InvokeRequired Then
@@ -366,10 +366,10 @@ Partial Public Class frmMain
                     For Each psvr As dsSolvenexEnvironmentTest.ProfileValveTestDtlRow In dsSolvenex.ProfileValveTestDtl
                         If pinNbr = psvr.FeedBackPin Then
                             valveNbr = psvr.ValveNbr
-                            CurrentResult = psvr.VerificationType.ToUpper
+                            VerifyType = psvr.VerificationType.ToUpper
                         End If
                     Next
-                    CurrentSetting = InputResult(InputChg.State, CurrentResult)
+                    CurrentSetting = InputResult(InputChg.State, VerifyType)
                     CurntInputState(valveNbr) = CurrentSetting
                     If ManualTestButton Then
                         ManualTestResult(valveNbr)

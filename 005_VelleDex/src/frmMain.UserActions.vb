@@ -261,14 +261,14 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ManualTestResult(pCntr As Integer)
+    Private Sub ManualTestResult(pValveNbr As Integer)
         Try
-            Dim lblStatus As Label = GetLabelCtrl(pCntr, "Status")
-            Dim lblTest As Label = GetLabelCtrl(pCntr, "Test")
+            Dim lblStatus As Label = GetLabelCtrl(pValveNbr, "Status")
+            Dim lblTest As Label = GetLabelCtrl(pValveNbr, "Test")
             ' A valve passes when its input state is 0 and its status label reads VALVE_ON, or
             ' when the input is non-zero and the label reads VALVE_OFF. Any other pairing fails.
-            ' pCntr must be a valid index into CurntInputState.
-            If CurntInputState(pCntr) = 0 Then
+            ' pValveNbr must be a valid index into CurntInputState.
+            If CurntInputState(pValveNbr) = 0 Then
                 If lblStatus.Text.ToUpper() = "VALVE_ON" Then
                     lblTest.Text = "Passed"
                 Else

@@ -27,14 +27,14 @@ Public Class frmViewResultsDtl
     ''' LIKE patterns per record kind; an empty string means that kind is not queried. The "%"
     ''' default is replaced at load while the cycle-test box is checked.
     ''' </summary>
-    Dim pRecType1 As String = "%"
-    Dim pRecType2 As String = ""
-    Dim pRecType3 As String = ""
+    Dim pValveCycleTestRecType As String = "%"
+    Dim pValveTestRecType As String = ""
+    Dim pEnvironmentRecType As String = ""
     ''' <summary>
     ''' CAN bus rows are loaded with no record-type filter, so this pattern is never passed to a
     ''' query.
     ''' </summary>
-    Dim pRecType4 As String = "CB Log Result"
+    Dim pCanBusRecType As String = "CB Log Result"
 
     Private taResultMstr As New dsSolvenexEnvironmentTestTableAdapters.ResultMasterTableAdapter
     Private tblResultMstr As New dsSolvenexEnvironmentTest.ResultMasterDataTable
@@ -48,7 +48,7 @@ Public Class frmViewResultsDtl
         Try
             Set_DBConnectionString()
             If chkValveCycleTest.Checked Then
-                pRecType1 = "VCT-Complete%"
+                pValveCycleTestRecType = "VCT-Complete%"
             End If
             If mResultMstrKey <> 0 Then
                 taResultMstr.SetCommandTimeOut(My.Settings.DBConnectionTimeout)
@@ -85,8 +85,8 @@ Public Class frmViewResultsDtl
         Try
             Dim dt As New dsSolvenexEnvironmentTest.ResultDetailDataTable
 
-            Dim dt2 As New dsSolvenexEnvironmentTest.ResultDetailDataTable
-            Dim dt3 As New dsSolvenexEnvironmentTest.ResultDetailDataTable
+            Dim dtValveTest As New dsSolvenexEnvironmentTest.ResultDetailDataTable
+            Dim dtEnvironment As New dsSolvenexEnvironmentTest.ResultDetailDataTable
 
             Dim dtMerge As New System.Data.DataTable
             Dim dtView As DataView
@@ -95,8 +95,8 @@ Public Class frmViewResultsDtl
             ' Time is stripped so the query window is midnight to the next midnight, one full day.
             Dim pStDate As Date = dtpParmDate.Value.Date
             dt.Clear()
-            dt2.Clear()
-            dt3.Clear()
+            dtValveTest.Clear()
+            dtEnvironment.Clear()
 
             ResultDetailTableAdapter.SetCommandTimeOut(My.Settings.DBConnectionTimeout)
             DsSolvenexEnvironmentTest.ResultDetail.Clear()
@@ -109,31 +109,31 @@ Public Class frmViewResultsDtl
                 ' and keeps fill order unsorted.
                 ResultDetailTableAdapter.FillByMstrKeyDate(DsSolvenexEnvironmentTest.ResultDetail, mResultMstrKey, pStDate, pStDate.AddDays(1))
             Else
-                If pRecType2 <> "" Then
-                    ' Selecting valve tests suppresses the cycle-test query. pRecType1 stays empty
+                If pValveTestRecType <> "" Then
+                    ' Selecting valve tests suppresses the cycle-test query. pValveCycleTestRecType stays empty
                     ' until SetParms runs again.
-                    pRecType1 = ""
-                    ResultDetailTableAdapter.FillByRecTypeDate(dt2, mResultMstrKey, pRecType2, pStDate, pStDate.AddDays(1))
+                    pValveCycleTestRecType = ""
+                    ResultDetailTableAdapter.FillByRecTypeDate(dtValveTest, mResultMstrKey, pValveTestRecType, pStDate, pStDate.AddDays(1))
                 End If
-                If pRecType1 <> "" Then
-                    ResultDetailTableAdapter.FillByRecTypeDate(dt, mResultMstrKey, pRecType1, pStDate, pStDate.AddDays(1))
+                If pValveCycleTestRecType <> "" Then
+                    ResultDetailTableAdapter.FillByRecTypeDate(dt, mResultMstrKey, pValveCycleTestRecType, pStDate, pStDate.AddDays(1))
                 End If
 
-                If pRecType3 <> "" Then
-                    ResultDetailTableAdapter.FillByResultMstr_RecType(dt3, mResultMstrKey, pRecType3)
-                    ResultDetailTableAdapter.FillByRecTypeDate(dt3, mResultMstrKey, pRecType3, pStDate, pStDate.AddDays(1))
+                If pEnvironmentRecType <> "" Then
+                    ResultDetailTableAdapter.FillByResultMstr_RecType(dtEnvironment, mResultMstrKey, pEnvironmentRecType)
+                    ResultDetailTableAdapter.FillByRecTypeDate(dtEnvironment, mResultMstrKey, pEnvironmentRecType, pStDate, pStDate.AddDays(1))
                 End If
                 ' Valve-then-time order applies only when cycle tests are the sole kind; any mix
                 ' sorts purely by time.
-                If pRecType1 <> "" And pRecType2 = "" And pRecType3 = "" Then
+                If pValveCycleTestRecType <> "" And pValveTestRecType = "" And pEnvironmentRecType = "" Then
                     pSortExpr = "ValveNbr, TimeStamp"
                 End If
 
-                If dt2.Rows.Count > 0 Then
-                    dt.Merge(dt2)
+                If dtValveTest.Rows.Count > 0 Then
+                    dt.Merge(dtValveTest)
                 End If
-                If dt3.Rows.Count > 0 Then
-                    dt.Merge(dt3)
+                If dtEnvironment.Rows.Count > 0 Then
+                    dt.Merge(dtEnvironment)
                 End If
 
                 ' ToTable materialises the sorted view, and merging it into the cleared bound
@@ -153,7 +153,7 @@ Public Class frmViewResultsDtl
         Dim pCSVFileName As String = My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData & "\" &
             "Export_" & Format(Now, "MMddyyhhmmss") & ".csv"
         Dim pExportString As String = ""
-        Dim srtWriter As System.IO.StreamWriter = Nothing
+        Dim csvWriter As System.IO.StreamWriter = Nothing
         Dim pResultName, pResultEndTime, pResultProfileName, pResultStartTime, pResultDesc As String
         Dim pResultEndHdr As String = ""
         Dim pResultProfileHdr As String = ""
@@ -260,16 +260,16 @@ Public Class frmViewResultsDtl
             Next
 
             If pExportString <> "" Then
-                srtWriter = New System.IO.StreamWriter(pCSVFileName)
-                srtWriter.Write(pExportString)
-                srtWriter.Close()
+                csvWriter = New System.IO.StreamWriter(pCSVFileName)
+                csvWriter.Write(pExportString)
+                csvWriter.Close()
             End If
             ' Opens the file with whatever program the shell associates with .csv.
             System.Diagnostics.Process.Start(pCSVFileName)
         Catch ex As Exception
             AppLogger.LogMsgUncond(LogLevel.All, "Error in frmViewResultsDtl.tsbExport_Click:  {0}", ex.ToString)
         Finally
-            srtWriter = Nothing
+            csvWriter = Nothing
         End Try
     End Sub
 
@@ -312,19 +312,19 @@ Public Class frmViewResultsDtl
     Private Sub SetParms()
         Try
             If chkValveCycleTest.Checked Then
-                pRecType1 = "VCT-Complete%"
+                pValveCycleTestRecType = "VCT-Complete%"
             Else
-                pRecType1 = ""
+                pValveCycleTestRecType = ""
             End If
             If chkValveTest.Checked Then
-                pRecType2 = "V%"
+                pValveTestRecType = "V%"
             Else
-                pRecType2 = ""
+                pValveTestRecType = ""
             End If
             If chkEnvironment.Checked Then
-                pRecType3 = "Env%"
+                pEnvironmentRecType = "Env%"
             Else
-                pRecType3 = ""
+                pEnvironmentRecType = ""
             End If
 
         Catch ex As Exception
