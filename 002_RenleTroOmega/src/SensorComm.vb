@@ -398,7 +398,7 @@ Public Class SensorComm
                 ' A failed send clears mConnectionStatus, so IsConnected reports False until a
                 ' later reply arrives.
                 mConnectionStatus = False
-                AppLogger.LogMsg(LogLevel.ERROR, "... Command {0} Failed Tx", Cmd.ToString())
+                AppLogger.LogMsg(LogLevel.ERROR, "... Command {0} Failed Tx", Cmd)
             End If
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.CRITICAL, "Watchport: Exception in TxCmd: {0}", ex.Message)

@@ -296,7 +296,7 @@ Public Class WatchportHComm
                 Result = True
             Else
                 mConnectionStatus = False
-                AppLogger.LogMsg(LogLevel.Warning, "... Command {0} Failed Tx", Cmd.ToString)
+                AppLogger.LogMsg(LogLevel.Warning, "... Command {0} Failed Tx", Cmd)
             End If
         Catch ex As Exception
             AppLogger.LogMsg(LogLevel.Error, "Watchport: Exception in TxCmd: {0}", ex.Message)

@@ -318,6 +318,7 @@ Partial Public Class frmMain
             AddHandler mDigIOctrl.InputChanged, AddressOf mDigIOctrl_InputChanged 'Handle input changes
 
             mDigIOctrl.Start()
+            Dim OutputChg As New OutputChange(1, True)
 
         Catch ex As Exception
             AppLogger.LogMsgUncond(LogLevel.FatalError, "Error in frmMain.StartDigIOctrl:  Error={0}", ex.ToString)

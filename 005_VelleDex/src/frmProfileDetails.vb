@@ -67,8 +67,6 @@ Public Class frmProfileDetails
 
     Private Sub frmProfileDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim dtlRecCnt As Integer
-
         Try
             Set_DBConnectionString()
             HideFields()
@@ -90,8 +88,6 @@ Public Class frmProfileDetails
         Catch ex As Exception
             MsgBox(ex.ToString())
         End Try
-
-        dtlRecCnt = dsSolvenex.ProfileDetail.Rows.Count
 
     End Sub
 

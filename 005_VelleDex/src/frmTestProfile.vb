@@ -174,7 +174,6 @@ Public Class frmTestProfile
     ''' </summary>
     Private Sub SetSelectedRow()
         Try
-            Dim foundInd As Integer = 0
             Dim foundName As String = ""
 
             If lstProfiles.SelectedIndex >= 0 Then

@@ -10,7 +10,6 @@ Public Class frmValveID
     Private mResultMstrKey As Integer = 0
     Private mRecordType As String = "VALVE"
     Private tmpTCCnt As Integer = 0
-    Private except1 As Exception
 
 
 #Region " Properties "
@@ -97,9 +96,8 @@ Public Class frmValveID
                 If DsSolvenexEnvironmentTest.ProfileMaster.Rows.Count = 1 Then
                     rwProfMstr = DsSolvenexEnvironmentTest.ProfileMaster.Rows(0)
                 Else
-                    except1 = New Exception("Profile Master record exception.  Record Count = " & _
-                                            DsSolvenexEnvironmentTest.ProfileMaster.Rows.Count)
-                    Throw except1
+                    Throw New Exception("Profile Master record exception.  Record Count = " & _
+                                        DsSolvenexEnvironmentTest.ProfileMaster.Rows.Count)
                 End If
                 taProfValveTestDtl.FillByProfileKey(DsSolvenexEnvironmentTest.ProfileValveTestDtl, mProfileKey)
             End If

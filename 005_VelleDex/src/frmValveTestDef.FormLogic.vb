@@ -307,12 +307,10 @@ Partial Public Class frmValveTestDef
 
             Next
 
-            Dim pnlCurrent As Panel = Nothing
             For lCount As Integer = 1 To mValveCount
                 ' Panels without a stored row have their inputs disabled until a test type is
                 ' chosen.
                 EnableControls(GetPanel(lCount - 1), ValveRecs(lCount - 1))
-                pnlCurrent = Nothing
             Next
         Catch lEx As Exception
         End Try
