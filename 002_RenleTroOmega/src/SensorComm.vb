@@ -162,7 +162,8 @@ Public Class SensorComm
             If (Regex.IsMatch(Value, PRESS_REGEX)) Then
                 ' Removes the five-character " PSIG" suffix, so "12.5 PSIG" becomes "12.5". If
                 ' parsing fails, the value stays at the Double.MinValue sentinel.
-                If (Not Double.TryParse(Value.Substring(0, Value.Length - 5), mPressurePSIG)) Then
+                If (Not Double.TryParse(Value.Substring(0, Value.Length - 5), System.Globalization.NumberStyles.Float, _
+                                        System.Globalization.CultureInfo.InvariantCulture, mPressurePSIG)) Then
                     mPressurePSIG = Double.MinValue
                 End If
             Else
@@ -273,14 +274,14 @@ Public Class SensorComm
         End If
     End Sub
     ''' <summary>
-    ''' Throws if already connected. Otherwise it opens a serial link using the stored port name and
-    ''' baud rate.
+    ''' Throws if already connected. Otherwise it opens a serial link using the stored port name,
+    ''' baud rate and framing.
     ''' </summary>
     Public Sub Connect()
         If (Me.IsConnected) Then
             Throw New InvalidOperationException("The Reader is already Connected")
         Else
-            ConnectSerial(mPortName, mBaudRate)
+            ConnectSerial(mPortName, mBaudRate, mParity, mDataBits, mStopBits)
         End If
     End Sub
     Public Sub Connect(ByVal PortName As String)
@@ -348,6 +349,9 @@ Public Class SensorComm
     Protected Function TxCommand(ByVal Cmd As String) As Boolean
         Try
             mRxEvent.[Event].Reset()
+            Dim Stale As String = Nothing
+            While (mRxRspQueue.TryDequeue(Stale, 0))
+            End While
             DebugPrintFrame("Tx", Cmd)
             Return mComm.Send(Cmd)
         Catch ex As Exception
