@@ -5,6 +5,7 @@ Imports RenleTro.Utility
 Imports System.IO.Ports
 Imports System.Threading
 Imports System.Text.RegularExpressions
+Imports System.Globalization
 
 
 Public Class WatchportHComm
@@ -267,8 +268,9 @@ Public Class WatchportHComm
     End Function
 
     ''' <summary>
-    ''' Replies are matched to commands only by arrival order. Nothing clears the reply queue, so a
-    ''' reply that comes after its timeout is taken as the reply to the next command. A link that is
+    ''' Replies are matched to commands only by arrival order. Any reply still queued is dropped
+    ''' before the command is sent, so a reply that came after its timeout is not taken as the reply
+    ''' to the next command. A link that is
     ''' down throws InvalidOperationException here; any other exception is logged and gives False.
     ''' </summary>
     Protected Function TxCmdRxRsp(ByVal Cmd As String, ByRef Rsp As String, Optional ByVal RspTimeOut_ms As Integer = CMD_RESPONSE_TIME_OUT) As Boolean
@@ -276,6 +278,9 @@ Public Class WatchportHComm
         Dim Result As Boolean = False
 
         Try
+            Dim Stale As String = Nothing
+            While mRxRspQueue.TryDequeue(Stale, 0)
+            End While
             If TxCmd(Cmd) Then
                 Result = RxRsp(Rsp, RspTimeOut_ms)
             End If
@@ -389,10 +394,11 @@ Public Class WatchportHComm
             Sensor.Connect(ComPort)
             Result = Sensor.IsConnected
             Sensor.Disconnect()
-            Sensor.Dispose()
-            Sensor = Nothing
         Catch ex As Exception
             Result = False
+        Finally
+            Sensor.Dispose()
+            Sensor = Nothing
         End Try
         Return Result
 
@@ -462,13 +468,13 @@ Public Class WatchportHComm
         ''' </summary>
         Public Sub New(ByVal Temp As String)
             If Regex.IsMatch(Temp, TEMPF_REGEX) Then
-                If Double.TryParse(Temp.TrimEnd("F"c), mTempF) Then
+                If Double.TryParse(Temp.TrimEnd("F"c), NumberStyles.Float, CultureInfo.InvariantCulture, mTempF) Then
                     mTempC = ConvertFtoC(mTempF)
                 Else
                     mTempF = Double.MinValue
                 End If
             ElseIf Regex.IsMatch(Temp, TEMPC_REGEX) Then
-                If Double.TryParse(Temp.TrimEnd("C"c), mTempC) Then
+                If Double.TryParse(Temp.TrimEnd("C"c), NumberStyles.Float, CultureInfo.InvariantCulture, mTempC) Then
                     mTempF = ConvertCtoF(mTempC)
                 Else
                     mTempC = Double.MinValue
