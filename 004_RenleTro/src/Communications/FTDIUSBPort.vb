@@ -268,8 +268,13 @@ Public Class FTDIUSBPort
     Public Sub Disconnect()
         If (Not mPollThread Is Nothing) AndAlso (mPollThread.IsAlive) Then
             mPollThread.Abort()
+            mPollThread.Join()
         End If
         mFTDI.Close()
+        If (Not mRxCharsReceivedEvent Is Nothing) Then
+            mRxCharsReceivedEvent.Close()
+            mRxCharsReceivedEvent = Nothing
+        End If
     End Sub
 
     ''' <summary>
@@ -371,7 +376,10 @@ Public Class FTDIUSBPort
             If (mFTDIStatus = FTDI.StatusCode.OK) Then
                 ' Bytes land at buffer(offset) onward; the buffer is left untouched when the
                 ' driver read fails.
-                Array.Copy(tmpBuffer, 0, buffer, offset, numBytes)
+                Array.Copy(tmpBuffer, 0, buffer, offset, numBytesRead)
+                numBytes = numBytesRead
+            Else
+                numBytes = 0
             End If
 
         End If
