@@ -280,7 +280,7 @@ Namespace RFID.FEIG.LR200
             ' BlocksToRead 0 gives an empty buffer, and the loop body never runs, so the result is
             ' an empty array and True.
             Dim Buffer(BlocksToRead - 1) As UInt32
-            EndBlock = StartBlock + BlocksToRead - 1
+            EndBlock = CInt(StartBlock) + BlocksToRead - 1
 
             Dim Count As Integer
             Dim Blocks As UInt32()
