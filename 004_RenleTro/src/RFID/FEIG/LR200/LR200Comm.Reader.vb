@@ -828,6 +828,7 @@ Namespace RFID.FEIG.LR200
                     End If
                 End If
             Catch ex As Exception
+                mLastStatus = StatusCode.InternalClassError
 
             End Try
 
