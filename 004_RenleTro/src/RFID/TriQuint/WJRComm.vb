@@ -1679,6 +1679,9 @@ Public Class WJRComm
             End If
         Catch ex As Exception
             ' An unexpected exception has occurred
+            mLastError = ErrorCode.UndefinedError
+            mLastStatus = StatusCode.Error
+            AppLogger.LogMsg(LogLevel.Error, "WJRComm: Exception in RxRsp: {0}", ex.Message)
          End Try
 
 
