@@ -94,7 +94,7 @@ Public Module WJRSupport
             Case ErrorCode.NVSProtectionViolation
                 Return "NVS Protection Violation"
             Case ErrorCode.NVSAccessError
-                Return "NVC Access Error"
+                Return "NVS Access Error"
             Case ErrorCode.NVSWriteVerifyFail
                 Return "NVS Write Verify Failed"
             Case ErrorCode.IncorrectPasscode
