@@ -7,6 +7,7 @@ Imports System.Data.SqlClient
 Public Class DBManager
     Private DA As NapexCommon.DataAccess
     Private oDS As System.Data.DataSet
+    Private Shared ReadOnly InvIDRandom As New System.Random
 
 
 #Region "Methods/Functions"
@@ -14,7 +15,7 @@ Public Class DBManager
     ''' <summary>
     ''' If DA cannot be created, the error is only logged and DA stays Nothing. Later calls then
     ''' fail inside their own Try blocks, or escape from GetIdentityValue and ResultSummaryCnt,
-    ''' which have none.
+    ''' which do not catch them.
     ''' </summary>
     Sub New()
         Try
@@ -158,7 +159,7 @@ Public Class DBManager
     End Function
 
     ''' <summary>
-    ''' The value is written unquoted, exactly as ToString gives it under the current culture.
+    ''' The value is written unquoted, formatted with the invariant culture.
     ''' AllowNulls has no effect, so a null column always gives NULL.
     ''' </summary>
     Function NumberToInsertValue(ByVal Row1 As DataRow, ByVal pColumn As String, Optional ByVal AllowNulls As Boolean = True) As String
@@ -170,7 +171,7 @@ Public Class DBManager
         If Row1.IsNull(pColumn) Then
             Val = "NULL"
         Else
-            Val = Row1(pColumn).ToString
+            Val = Convert.ToString(Row1(pColumn), System.Globalization.CultureInfo.InvariantCulture)
         End If
 
         Return Val
@@ -204,7 +205,7 @@ Public Class DBManager
     ''' The date is formatted with DateFmt and wrapped in single quotes. Callers that pass their own
     ''' format control what SQL Server has to parse.
     ''' </summary>
-    Function DateToInsertValue(ByVal DateVal As DateTime, Optional ByVal DateFmt As String = "MM/dd/yyy hh:mm:ss") As String
+    Function DateToInsertValue(ByVal DateVal As DateTime, Optional ByVal DateFmt As String = "MM/dd/yyy HH:mm:ss") As String
         'Returns a string formatted to be inserted into the native table
         Dim Val As String
         Val = "'" & DateVal.ToString(DateFmt) & "'"
@@ -232,10 +233,13 @@ Public Class DBManager
     Function EncodeInventoryID() As String
         Dim rnd As System.Random
         Dim InvID As String = ""
-        rnd = New System.Random
+        rnd = InvIDRandom
 
         'Create the inventory ID from the current date and randomized number
-        Dim RandomInt As Integer = rnd.Next(10000, 99999)
+        Dim RandomInt As Integer
+        SyncLock rnd
+            RandomInt = rnd.Next(10000, 99999)
+        End SyncLock
         InvID = Format(Now, "yyyyMMddHHmmssfff") + RandomInt.ToString
 
         Return InvID
@@ -486,7 +490,7 @@ Public Class DBManager
     ''' <summary>
     ''' Uses its own SqlConnection from SettingsConnectionString, not DA. Connect Timeout=300 covers
     ''' opening the connection, and DBConnectionTimeout covers running the procedure. There is no
-    ''' Try here, so errors reach the caller.
+    ''' Catch here, so errors reach the caller.
     ''' </summary>
     Sub ResultSummaryCnt(ByVal pMstrKey As Integer, ByVal pValveNbr As Integer, ByVal pRsltType As String, _
                          ByRef TstCnt As Integer, ByRef PassCnt As Integer, ByRef pValveID As String)
@@ -536,20 +540,24 @@ Public Class DBManager
         outParamValveID.Direction = ParameterDirection.Output
         qry.Parameters.Add(outParamValveID)
 
-        If Not qry.Connection.State = ConnectionState.Open Then
-            qry.Connection.Open()
-        End If
-        ' Only the output parameters are used. The scalar result is discarded.
-        qry.ExecuteScalar()
+        Try
+            If Not qry.Connection.State = ConnectionState.Open Then
+                qry.Connection.Open()
+            End If
+            ' Only the output parameters are used. The scalar result is discarded.
+            qry.ExecuteScalar()
 
-        ' If the procedure leaves a count output NULL, CInt throws here.
-        TstCnt = CInt(qry.Parameters("@TestCnt").Value)
-        PassCnt = CInt(qry.Parameters("@PassCnt").Value)
-        pValveID = qry.Parameters("@ValveID").Value.ToString
-
-        If qry.Connection.State = ConnectionState.Open Then
-            qry.Connection.Close()
-        End If
+            ' If the procedure leaves a count output NULL, CInt throws here.
+            TstCnt = CInt(qry.Parameters("@TestCnt").Value)
+            PassCnt = CInt(qry.Parameters("@PassCnt").Value)
+            pValveID = qry.Parameters("@ValveID").Value.ToString
+        Finally
+            If qry.Connection.State = ConnectionState.Open Then
+                qry.Connection.Close()
+            End If
+            qry.Dispose()
+            DBConn.Dispose()
+        End Try
 
     End Sub
 
