@@ -118,15 +118,15 @@ Public Class ElectronicMail
     End Sub
 
     ''' <summary>
-    ''' The body is pMsg, trimmed; the Msg property is not used. An empty entry in ToAddr, such as
-    ''' after a trailing ";", makes To.Add throw. Every error is shown in a message box and returns
+    ''' The body is pMsg, trimmed; the Msg property is not used. Empty entries in ToAddr, such as
+    ''' after a trailing ";", are skipped. Every error is shown in a message box and returns
     ''' False.
     ''' </summary>
     Function SendEmail(ByVal pMsg As String) As Boolean
 
         Try
             Dim FromAddress As New MailAddress(_FromAddr)
-            Dim ToAddress() As String = ToAddr.Split(";"c)
+            Dim ToAddress() As String = ToAddr.Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries)
 
             Using msg As New MailMessage()
                 For Each addr As String In ToAddress
