@@ -32,6 +32,10 @@ Public Class DigitalIO
     ''' sent.
     ''' </summary>
     Private Const WAKEUP_INTERVAL_MS As Integer = 5000
+    ''' <summary>
+    ''' Receive parser state, kept between DataRx callbacks.
+    ''' </summary>
+    Private mRxStatus As New RxPacketState
 #End Region
 
 #Region "New, Start, Stop, Log, ThreadMain"
@@ -178,12 +182,12 @@ Public Class DigitalIO
 
 
     ''' <summary>
-    ''' Parser state is created per call, so a frame must arrive whole within one DataRx buffer. A
-    ''' partial frame at the end of the buffer is dropped.
+    ''' Parser state is kept in mRxStatus between calls, so a frame may span several DataRx
+    ''' buffers.
     ''' </summary>
     Private Sub ProcessRxData(ByVal RxData() As Byte, ByVal Count As Integer)
         Dim Idx As Integer
-        Dim Status As New RxPacketState
+        Dim Status As RxPacketState = mRxStatus
         Dim C As Char
 
         Try
@@ -295,6 +299,7 @@ Public Class DigitalIO
                 End Select
             Next
         Catch ex As Exception
+            Status.Reset()
         End Try
     End Sub
     Private Sub ProcessMessage(ByVal XmlMsg As String)
@@ -345,6 +350,7 @@ Public Class DigitalIO
             AddHandler mClient.ConnectionStatusChanged, AddressOf mClient_ConnectionStatusChanged
             AddHandler mClient.DataRx, AddressOf mClient_DataRx
         End If
+        mRxStatus.Reset()
         If (mClient.Connect(mIPAddress, mPort)) Then
             Success = True
 
