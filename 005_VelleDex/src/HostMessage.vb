@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Xml.Serialization
 
-<DebuggerDisplay("{ToString()},nq}")>
+<DebuggerDisplay("{ToString(),nq}")>
 Public MustInherit Class HostMessage
 #Region "Message Name and ToString Method"
    ''' <summary>
