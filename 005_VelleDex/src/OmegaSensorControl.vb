@@ -262,7 +262,7 @@ Public Class OmegaSensorControl : Inherits ThreadManager
                     ' is probed. On failure the next pass reconnects through InitEntry.
                     Case WaitHandle.WaitTimeout
                         'check cxn again in case the device isn't plugged in
-                        If Not mSensorComm.GetDeviceInformation(mDeviceInfo) Then
+                        If mSensorComm IsNot Nothing AndAlso Not mSensorComm.GetDeviceInformation(mDeviceInfo) Then
                             SetState(CtrlState.Faulted)
                             Disconnect()
                         End If
