@@ -188,12 +188,13 @@ Public Class WatchportSensorControl : Inherits ThreadManager
 
     ''' <summary>
     ''' In Faulted or Initializing the worker may be in the reconnect path, which never drains the
-    ''' queue, so shutdown is signalled directly. A StopPollingSensorWithWait caller then gets no
-    ''' mPollSensorStopped signal from this path.
+    ''' queue, so shutdown is signalled directly and mPollSensorStopped is set here for a
+    ''' StopPollingSensorWithWait caller.
     ''' </summary>
     Public Sub StopPollingSensor()
         If (mCurrentState = CtrlState.Faulted) Or (mCurrentState = CtrlState.Initializing) Then
             ShutdownEvent.Set()
+            mPollSensorStopped.Set()
         Else
             mEventQueue.Enqueue(New CtrlEvent(CtrlEventId.PollSensorStop))
         End If
@@ -233,8 +234,8 @@ Public Class WatchportSensorControl : Inherits ThreadManager
     End Sub
 
     ''' <summary>
-    ''' Same loop as the pressure monitor. The 1 ms shutdown check leaves the poll rate to the
-    ''' duration of the two sensor reads.
+    ''' Same loop as the pressure monitor. After each poll the worker waits the poll interval,
+    ''' ended early by shutdown or a queued request.
     ''' </summary>
     Protected Overrides Sub ThreadMain()
         Dim shutDown As Boolean = False
@@ -255,10 +256,14 @@ Public Class WatchportSensorControl : Inherits ThreadManager
                     Continue Do
                 ElseIf Not IsConnected Then
                     InitEntry()
-                    ' failcount counts every reconnect attempt for the life of the thread and is
-                    ' never reset. From the 11th attempt on, the state is left Faulted after
-                    ' InitEntry returns, even when it connected.
-                    failcount += 1
+                    ' failcount counts consecutive failed reconnect attempts and is reset on a
+                    ' successful connection. From the 11th consecutive failure on, the state is
+                    ' left Faulted after InitEntry returns.
+                    If IsConnected Then
+                        failcount = 0
+                    Else
+                        failcount += 1
+                    End If
                     If failcount > 10 Then
                         SetState(CtrlState.Faulted)
                     End If
@@ -273,13 +278,14 @@ Public Class WatchportSensorControl : Inherits ThreadManager
                 Select Case eventIndex
                     Case 0, 1
                     Case 2
-                        '250ms wakeup time for polling sensor
+                        'wait the poll interval between sensor reads
                         PollTempHumSensor()
+                        WaitHandle.WaitAny(New WaitHandle() {ShutdownEvent, mEventQueue.WaitDequeue}, mSensorPollTime_ms, False)
                     ' No activity for mWakeupInterval, so probe the device by reading its name.
                     ' Failure makes the next pass reconnect.
                     Case WaitHandle.WaitTimeout
                         'check cxn again in case the device isn't plugged in
-                        If Not mSensorComm.GetDeviceName(mDeviceName) Then
+                        If mSensorComm IsNot Nothing AndAlso Not mSensorComm.GetDeviceName(mDeviceName) Then
                             SetState(CtrlState.Faulted)
                             Disconnect()
                         End If
