@@ -66,15 +66,17 @@ Public Class clsDataManager
 
     ''' <summary>
     ''' Maps a .NET type name, as given by Type.Name (for example "Int32"), to a SqlDbType. Int16,
-    ''' Int32 and Int64 all map to Int. Any name not listed here falls through to NVarChar.
+    ''' Int32 map to Int, and Int64 maps to BigInt. Any name not listed here falls through to NVarChar.
     ''' </summary>
     Public Shared Function ConvertType(ByVal SystemDataType As String) As SqlDbType
         ' Default used for every type name without a Case below.
         ConvertType = SqlDbType.NVarChar
         Try
             Select Case SystemDataType
-                Case "Int16", "Int32", "Int64"
+                Case "Int16", "Int32"
                     ConvertType = SqlDbType.Int
+                Case "Int64"
+                    ConvertType = SqlDbType.BigInt
                 Case "Decimal"
                     ConvertType = SqlDbType.Decimal
                 Case "String"
@@ -174,6 +176,7 @@ Public Class clsDataManager
                 bRtn = True
             Catch ex As Exception
                 AppLogger.LogMsg(LogLevel.Error, "Exception in clsDataMgr.dmProfileMaster.Get_ProfileMaster Error={0}", ex.Message)
+                If mConnection IsNot Nothing AndAlso mConnection.State = ConnectionState.Open Then mConnection.Close()
             End Try
             Return bRtn
         End Function
@@ -225,6 +228,7 @@ Public Class clsDataManager
 
             Catch ex As Exception
                 AppLogger.LogMsg(LogLevel.Error, "Exception in clsDataMgr.dmCanBusCommands.GetByIdent Error={0}", ex.Message)
+                If mConnection IsNot Nothing AndAlso mConnection.State = ConnectionState.Open Then mConnection.Close()
             End Try
             Return GetByIdent
 
@@ -263,6 +267,7 @@ Public Class clsDataManager
 
             Catch ex As Exception
                 AppLogger.LogMsg(LogLevel.Error, "Exception in clsDataMgr.dmCanBusCommands.GetByIdent Error={0}", ex.Message)
+                If mConnection IsNot Nothing AndAlso mConnection.State = ConnectionState.Open Then mConnection.Close()
             End Try
             Return Get_All
 
@@ -310,6 +315,7 @@ Public Class clsDataManager
 
             Catch ex As Exception
                 AppLogger.LogMsg(LogLevel.Error, "Exception in clsDataMgr.dmCanBusCommands.GetByCommandName Error={0}", ex.Message)
+                If mConnection IsNot Nothing AndAlso mConnection.State = ConnectionState.Open Then mConnection.Close()
             End Try
             Return GetByCommandName
 
@@ -353,6 +359,7 @@ Public Class clsDataManager
 
             Catch ex As Exception
                 AppLogger.LogMsg(LogLevel.Error, "Exception in clsDataMgr.dmCanBusCommands.Update Error={0}", ex.Message)
+                If mConnection IsNot Nothing AndAlso mConnection.State = ConnectionState.Open Then mConnection.Close()
 
             End Try
             Return bRtn
@@ -522,6 +529,7 @@ Public Class clsDataManager
 
             Catch ex As Exception
                 AppLogger.LogMsg(LogLevel.Error, "Exception in clsDataMgr.dmCanProfileDtl.Get_CanProfileDtlRow Error={0}", ex.Message)
+                If mConnection IsNot Nothing AndAlso mConnection.State = ConnectionState.Open Then mConnection.Close()
             End Try
             Return bRtn
         End Function
@@ -708,7 +716,7 @@ Public Class clsDataManager
             Finally
                 ' Closing in Finally returns the shared connection to the closed state after a
                 ' read error too.
-                If cmd.Connection.State = ConnectionState.Open Then
+                If (cmd IsNot Nothing) AndAlso (cmd.Connection IsNot Nothing) AndAlso (cmd.Connection.State = ConnectionState.Open) Then
                     cmd.Connection.Close()
                 End If
             End Try
