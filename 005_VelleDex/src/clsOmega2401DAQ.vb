@@ -517,7 +517,6 @@ Public Class clsOmega2401DAQ
         Catch ex As Exception
             ' Initialized stays False after an exception, so initialization is retried on the next
             ' pass.
-            MsgBox(ex.ToString)
             RenleTro.Logger.AppLogger.LogMsg(RenleTro.Logger.LogLevel.Critical, "clsOmega2401DAQ.InitEntry: Exception:" & ex.ToString)
         End Try
 
@@ -532,7 +531,7 @@ Public Class clsOmega2401DAQ
                 Case CtrlEventID.BeginTCScans
 
                     'Start the scan (arm the device)
-                    Me.mDAQ2401Device.Arm(mFiFo)
+                    mResponse = Me.mDAQ2401Device.Arm(mFiFo)
 
 
                     System.Threading.Thread.Sleep(200)
@@ -550,7 +549,7 @@ Public Class clsOmega2401DAQ
 
                     ' Disarm is used to stop the  scan or measurement cycle when it has
                     ' been started using Arm.
-                    Me.mDAQ2401Device.Disarm()
+                    mResponse = Me.mDAQ2401Device.Disarm()
 
                     If mResponse.IsError Then
                         RaiseEvent DAQErrorOccurred(mResponse)
@@ -563,7 +562,7 @@ Public Class clsOmega2401DAQ
 
                 Case CtrlEventID.ShutdownDAQ
 
-                    mDAQ2401Device.Disconnect()
+                    mResponse = mDAQ2401Device.Disconnect()
                     If mResponse.IsError Then
                         RaiseEvent DAQErrorOccurred(mResponse)
                         Exit Sub
