@@ -129,6 +129,7 @@ Public Class frmCanBusCmdMnt
             cboHasDirection.SelectedIndex = -1
             cboHasPosition.SelectedIndex = -1
             cboHasResult.SelectedIndex = -1
+            rwCanBusCommands = Nothing
 
 
         Catch ex As Exception
@@ -198,7 +199,7 @@ Public Class frmCanBusCmdMnt
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
             If ValidateForm() = True Then
-                If CrntScreenState = ScreenState.Insert Then
+                If CrntScreenState = ScreenState.Insert OrElse (CrntScreenState = ScreenState.Modify AndAlso rwCanBusCommands Is Nothing) Then
                     ' The new row comes from a throwaway table, so the bound table is unchanged
                     ' until GetCommands reloads it after a successful insert.
                     Dim tblTmp As New dsSolvenexEnvironmentTest.CanBusCommandsDataTable
