@@ -193,6 +193,10 @@ Public Class frmCanBusManualCmds
 
     Private Sub mCBValveTestMgr_CanBusResponse(ByVal ValveID As String, ByVal Reslt As Boolean, ByVal RetrnValu As String)
         Try
+            ' CanBusResponse is shared by all valves; only replies for this form's valve are shown.
+            If mValveAddress <> String.Empty AndAlso ValveID <> mValveAddress Then
+                Return
+            End If
             ' This method is on a 'non-GUI' thread... Call the Invoke() method
             ' to touch a GUI object...
             If (Me.InvokeRequired) Then
