@@ -270,6 +270,13 @@ Public Class frmCanBusTestDtl
 
 		Try
 			If CrntScreenState = ScreenState.Insert Then
+				If cboCommand.SelectedValue Is Nothing Then
+					BigMessageBox.Show("Please select a Command",
+									   "Validation Error",
+									   MessageBoxButtons.OK,
+									   MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+					Return boolScreenValid
+				End If
 				' A new step must differ from every step shown in the grid.
 				For Each drv As DataGridViewRow In dgvCanProfileDtl.Rows
 					Dim Value1 As Decimal = drv.Cells(2).Value
@@ -286,13 +293,13 @@ Public Class frmCanBusTestDtl
 			ElseIf CrntScreenState = ScreenState.Delete Then
 
 			ElseIf CrntScreenState = ScreenState.Modify Then
-				' Compares every pair of grid rows, skipping a row against itself by index. The
-				' first duplicate found is reported and selected.
+				' Compares every pair of grid rows, skipping a row against itself by index, using the
+				' edited step for the row being modified. The first duplicate found is reported and selected.
 				For Each drv As DataGridViewRow In dgvCanProfileDtl.Rows
-					Dim Value1 As Decimal = drv.Cells(2).Value
+					Dim Value1 As Decimal = If(CInt(drv.Cells(0).Value) = rwCanProfileDtl.CanDtlKey, nudStep.Value, drv.Cells(2).Value)
 					duplicateStep = drv.Index
 					For Each drv2 As DataGridViewRow In dgvCanProfileDtl.Rows
-						Dim Value2 As Decimal = drv2.Cells(2).Value
+						Dim Value2 As Decimal = If(CInt(drv2.Cells(0).Value) = rwCanProfileDtl.CanDtlKey, nudStep.Value, drv2.Cells(2).Value)
 						If Not (duplicateStep = drv2.Index) And Value1 = Value2 Then
 							BigMessageBox.Show("Duplicate Step Values are not allowed! Please Correct",
 							   "Validation Error",
