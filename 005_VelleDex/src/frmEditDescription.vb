@@ -56,7 +56,8 @@ Public Class frmEditDescription
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox("Error Loading Result Master", MsgBoxStyle.Critical, Me.Text + "Load Error")
+            AppLogger.LogMsgUncond(LogLevel.Error, "Error in frmEditDescription_Load:  {0}", ex.ToString())
         End Try
     End Sub
 
