@@ -21,9 +21,8 @@ Partial Public Class frmMain
                 End If
             End If
 
-            mPressureCtrl.StopPollingSensorWithWait(1500)
-
             If mPressureCtrl IsNot Nothing Then
+                mPressureCtrl.StopPollingSensorWithWait(1500)
                 mPressureCtrl.ShutdownWithWait(500)
             End If
 
