@@ -93,9 +93,11 @@ Partial Public Class frmMain
                     If mEnvironmentMgr IsNot Nothing Then
                         mEnvironmentMgr = Nothing
                     End If
+                    frm.Dispose()
                     Return
                 End If
                 rwResultMstr = frm.rwResultMstr
+                frm.Dispose()
                 mEnvironmentMgr.rwResultMaster = rwResultMstr
                 mEnvironmentMgr.Start()
                 ' Scans stop whenever a test's environment manager stops, so each start resumes them.
@@ -295,7 +297,6 @@ Partial Public Class frmMain
             If btnStartTest.Text = "Stop Test" Then
                 btnStartTest.Enabled = True
             End If
-            btnStartTest.Enabled = True
         Catch ex As Exception
             AppLogger.LogMsgUncond(LogLevel.Error, "Error in frmMain.EnableStartTest:  Error={0}", ex.ToString())
         End Try
