@@ -447,6 +447,7 @@ Partial Class frmProfileDetails
         '
         'StatusStrip1
         '
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tssRecCount, Me.tsslblStepCnt, Me.tssFiller, Me.tssMsg})
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 437)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.Size = New System.Drawing.Size(652, 22)
