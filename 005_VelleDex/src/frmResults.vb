@@ -168,6 +168,11 @@ Public Class frmResults
                 Me.btnTCId.Enabled = True
             End If
         Catch ex As Exception
+            ' A failed Save leaves no row that Continue or Exit may act on.
+            Me.dsSolvenex.ResultMaster.Clear()
+            Me.btnContinue.Enabled = False
+            Me.btnValveID.Enabled = False
+            Me.btnTCId.Enabled = False
             RenleTro.Logger.AppLogger.LogMsgUncond(RenleTro.Logger.LogLevel.Error, "Error in frmResults.btnSave_Click:  {0}", ex.ToString)
         End Try
     End Sub
@@ -180,6 +185,7 @@ Public Class frmResults
             frmValve.ResultMstrKey = Me.mResultMstrRow.ResultMstrKey
             frmValve.RecordType = "VALVE"
             frmValve.ShowDialog()
+            frmValve.Dispose()
         Catch ex As Exception
             RenleTro.Logger.AppLogger.LogMsgUncond(RenleTro.Logger.LogLevel.Error, "Error in frmResults.btnValveID_Click:  {0}", ex.ToString)
         End Try
@@ -193,6 +199,7 @@ Public Class frmResults
             ' Same entry form as valve IDs; RecordType alone selects thermocouple records.
             frmValve.RecordType = "THERMALCOUPLE"
             frmValve.ShowDialog()
+            frmValve.Dispose()
         Catch ex As Exception
             RenleTro.Logger.AppLogger.LogMsgUncond(RenleTro.Logger.LogLevel.Error, "Error in frmResults.btnTCId_Click:  {0}", ex.ToString)
         End Try
