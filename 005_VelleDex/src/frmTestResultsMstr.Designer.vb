@@ -177,7 +177,7 @@ Partial Class frmTestResultsMstr
         Me.btnExportData.Name = "btnExportData"
         Me.btnExportData.Size = New System.Drawing.Size(114, 31)
         Me.btnExportData.TabIndex = 5
-        Me.btnExportData.Text = "View Test Detail"
+        Me.btnExportData.Text = "Export Test Data"
         Me.btnExportData.UseVisualStyleBackColor = True
         '
         'btnExit
