@@ -176,8 +176,8 @@ Public Class frmValveID
                                 tmpTCCount = tmpTCCount + 1
                             End If
                         Next
-                        ' AddMissing reads the thermocouple count from this field, so it must be
-                        ' set before AddMissing runs.
+                        ' Keeps the thermocouple reading count; AddMissing works from the
+                        ' gTCTemperature positions.
                         tmpTCCnt = tmpTCCount
                         If tmpTCCount <> DsSolvenexEnvironmentTest.ResultValveID.Rows.Count Then
                             AddMissing()
@@ -210,16 +210,23 @@ Public Class frmValveID
         Dim found As Boolean = False
         Dim maxChk As Integer = 0
         Dim curIdx As Integer = 0
+        Dim tcSkip As New List(Of Integer)
         Try
             If mRecordType = "VALVE" Then
                 maxChk = rwProfMstr.ValveCount
             Else
-                maxChk = tmpTCCnt
+                maxChk = 0
+                For Each tmp As Double In gTCTemperature
+                    maxChk = maxChk + 1
+                    If tmp = Double.MaxValue Then
+                        tcSkip.Add(maxChk)
+                    End If
+                Next
             End If
 
-            ' The expected numbers are 0 to ValveCount-1 for valves and 1 to tmpTCCnt for
-            ' thermocouples, so the thermocouple check counts readings rather than positions: with
-            ' the example above it looks for 1 and 2.
+            ' The expected numbers are 0 to ValveCount-1 for valves and the 1-based gTCTemperature
+            ' positions for thermocouples, skipping Double.MaxValue entries: with the example above
+            ' it looks for 1 and 3.
             For nCtr As Integer = 1 To maxChk
                 For Each vlvRw As dsSolvenexEnvironmentTest.ResultValveIDRow In _
                                         DsSolvenexEnvironmentTest.ResultValveID
@@ -233,7 +240,7 @@ Public Class frmValveID
                     End If
 
                 Next
-                If found = False Then
+                If found = False AndAlso Not tcSkip.Contains(nCtr) Then
                     rwResultValveID = DsSolvenexEnvironmentTest.ResultValveID.NewResultValveIDRow
                     With rwResultValveID
                         .ResultMstrKey = mResultMstrKey
@@ -267,7 +274,7 @@ Public Class frmValveID
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Dim deletedRecords As Boolean = False
-        For Each vlvRw As dsSolvenexEnvironmentTest.ResultValveIDRow In DsSolvenexEnvironmentTest.ResultValveID
+        For Each vlvRw As dsSolvenexEnvironmentTest.ResultValveIDRow In DsSolvenexEnvironmentTest.ResultValveID.Select()
             If vlvRw.IsValveIDNull Then
                 vlvRw.Delete()
                 deletedRecords = True
@@ -293,7 +300,7 @@ Public Class frmValveID
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
-            For Each vlvRw As dsSolvenexEnvironmentTest.ResultValveIDRow In DsSolvenexEnvironmentTest.ResultValveID
+            For Each vlvRw As dsSolvenexEnvironmentTest.ResultValveIDRow In DsSolvenexEnvironmentTest.ResultValveID.Select()
                 If vlvRw.IsValveIDNull Then
                     vlvRw.Delete()
                     vlvRw.EndEdit()
