@@ -53,9 +53,11 @@ Public Class frmViewResults
             ' to them.
             ResultMasterTableAdapter.FillByAllRows(DsSolvenexEnvironmentTest.ResultMaster)
 
-            ' When no rows come back, the count label keeps its previous text.
+            ' When no rows come back, the count label shows zero.
             If DsSolvenexEnvironmentTest.ResultMaster.Rows.Count > 0 Then
                 ssResultMstrCnt.Text = DsSolvenexEnvironmentTest.ResultMaster.Rows.Count.ToString
+            Else
+                ssResultMstrCnt.Text = "0"
             End If
         Catch ex As Exception
             AppLogger.LogMsgUncond(LogLevel.ERR, _
@@ -198,7 +200,7 @@ Public Class frmViewResults
             Dim vwResult As New frmViewResultsDtl
             vwResult.ResultMstrKey = tmpRsltMstrKey
             ' Opens modally, so this form waits until the detail view closes.
-            vwResult.StartDate = tmpEndDate
+            vwResult.StartDate = tmpStartDate
             vwResult.ShowDialog()
         Else
             MsgBox("Select a Test row to view the details.", MsgBoxStyle.Information, "View Test Result Details")
