@@ -184,6 +184,7 @@ Public Class frmViewResultsDtl
             ' line.
             pResultDesc = pResultDesc.Replace(vbCrLf, " ")
             pResultDesc = pResultDesc.Replace(vbCr, " ")
+            pResultDesc = pResultDesc.Replace(vbLf, " ")
         End If
 
         Dim pStepNbr As String = ""
@@ -254,8 +255,8 @@ Public Class frmViewResultsDtl
                     If Not .IsTimeStampNull Then
                         pRecTime = .TimeStamp.ToString("G")
                     End If
-                    pExportString &= pStepNbr & "," & pValveNbr & "," & pValveId & "," & pTestResult & "," &
-                        pRecType & "," & pTemp & "," & pHumidity & "," & pPressure & "," & pResultDtlDesc & "," & pRecTime & vbCrLf
+                    pExportString &= CsvField(pStepNbr) & "," & CsvField(pValveNbr) & "," & CsvField(pValveId) & "," & CsvField(pTestResult) & "," &
+                        CsvField(pRecType) & "," & CsvField(pTemp) & "," & CsvField(pHumidity) & "," & CsvField(pPressure) & "," & CsvField(pResultDtlDesc) & "," & CsvField(pRecTime) & vbCrLf
                 End With
             Next
 
@@ -272,6 +273,13 @@ Public Class frmViewResultsDtl
             csvWriter = Nothing
         End Try
     End Sub
+
+    Private Function CsvField(ByVal value As String) As String
+        If value.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then
+            Return """" & value.Replace("""", """""") & """"
+        End If
+        Return value
+    End Function
 
     Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
         Try
@@ -349,12 +357,14 @@ Public Class frmViewResultsDtl
     ''' of them clears it. The re-entrant events this causes end without further changes.
     ''' </summary>
     Private Sub cbCanBus_CheckedChanged(sender As Object, e As EventArgs) Handles cbCanBus.CheckedChanged, chkEnvironment.CheckStateChanged, chkValveCycleTest.CheckStateChanged, chkValveTest.CheckStateChanged
-        If cbCanBus.Checked Then
-            chkValveCycleTest.Checked = False
-            chkValveTest.Checked = False
-            chkEnvironment.Checked = False
+        If sender Is cbCanBus Then
+            If cbCanBus.Checked Then
+                chkValveCycleTest.Checked = False
+                chkValveTest.Checked = False
+                chkEnvironment.Checked = False
+            End If
         Else
-            If chkValveTest.Checked Or chkEnvironment.Checked Or chkValveCycleTest.Checked Then
+            If DirectCast(sender, CheckBox).Checked Then
                 cbCanBus.Checked = False
             End If
         End If
