@@ -407,6 +407,7 @@ Public Class clsDataManager
 
             Catch ex As Exception
                 AppLogger.LogMsg(LogLevel.Error, "Exception in clsDataMgr.dmCanBusCommands.Insert Error={0}", ex.Message)
+                If mConnection IsNot Nothing AndAlso mConnection.State = ConnectionState.Open Then mConnection.Close()
 
             End Try
             Return bRtn
@@ -441,6 +442,7 @@ Public Class clsDataManager
 
             Catch ex As Exception
                 AppLogger.LogMsg(LogLevel.Error, "Exception in clsDataMgr.dmCanBusCommands.Delete Error={0}", ex.Message)
+                If mConnection IsNot Nothing AndAlso mConnection.State = ConnectionState.Open Then mConnection.Close()
 
             End Try
             Return bRtn
@@ -486,6 +488,7 @@ Public Class clsDataManager
                 bRtn = True
             Catch ex As Exception
                 AppLogger.LogMsg(LogLevel.Error, "Exception in clsDataMgr.dmCanProfileDtl.Get_CanProfileDtlRow Error={0}", ex.Message)
+                If mConnection IsNot Nothing AndAlso mConnection.State = ConnectionState.Open Then mConnection.Close()
             End Try
             Return bRtn
         End Function
@@ -576,6 +579,7 @@ Public Class clsDataManager
                 End If
             Catch ex As Exception
                 AppLogger.LogMsg(LogLevel.Error, "Exception in clsDataMgr.dmCanProfileDtl.Update Error={0}", ex.Message)
+                If mConnection IsNot Nothing AndAlso mConnection.State = ConnectionState.Open Then mConnection.Close()
             End Try
             Return bRtn
         End Function
@@ -634,7 +638,7 @@ Public Class clsDataManager
                 AppLogger.LogMsg(LogLevel.Error, "Exception in clsDataMgr.dmCanProfileDtl.Insert Error={0}", ex.Message)
                 ' Closing here after a failed insert leaves the shared connection closed, so the
                 ' next call's Open does not throw.
-                If (cmd IsNot Nothing) AndAlso (cmd.Connection.State = ConnectionState.Open) Then
+                If (cmd IsNot Nothing) AndAlso (cmd.Connection IsNot Nothing) AndAlso (cmd.Connection.State = ConnectionState.Open) Then
                     cmd.Connection.Close()
                 End If
             End Try
@@ -665,6 +669,7 @@ Public Class clsDataManager
                 End If
             Catch ex As Exception
                 AppLogger.LogMsg(LogLevel.Error, "Exception in clsDataMgr.dmCanProfileDtl.Delete Error={0}", ex.Message)
+                If mConnection IsNot Nothing AndAlso mConnection.State = ConnectionState.Open Then mConnection.Close()
             End Try
             Return bRtn
         End Function
@@ -782,7 +787,7 @@ Public Class clsDataManager
             Finally
                 ' Runs after both success and failure. The Nothing check covers an exception
                 ' raised before the command was created.
-                If (cmd IsNot Nothing) AndAlso (cmd.Connection.State = ConnectionState.Open) Then
+                If (cmd IsNot Nothing) AndAlso (cmd.Connection IsNot Nothing) AndAlso (cmd.Connection.State = ConnectionState.Open) Then
                     cmd.Connection.Close()
                 End If
             End Try
