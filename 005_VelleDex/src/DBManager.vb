@@ -202,13 +202,13 @@ Public Class DBManager
     End Function
 
     ''' <summary>
-    ''' The date is formatted with DateFmt and wrapped in single quotes. Callers that pass their own
-    ''' format control what SQL Server has to parse.
+    ''' The date is formatted with DateFmt under the invariant culture and wrapped in single quotes.
+    ''' Callers that pass their own format control what SQL Server has to parse.
     ''' </summary>
     Function DateToInsertValue(ByVal DateVal As DateTime, Optional ByVal DateFmt As String = "MM/dd/yyy HH:mm:ss") As String
         'Returns a string formatted to be inserted into the native table
         Dim Val As String
-        Val = "'" & DateVal.ToString(DateFmt) & "'"
+        Val = "'" & DateVal.ToString(DateFmt, System.Globalization.CultureInfo.InvariantCulture) & "'"
         Return Val
 
     End Function
