@@ -260,7 +260,9 @@ Public Class CanBusTests
         Dim key As Integer
         Try
             key = StartTest(frm)
-            Assert.True(WaitFor(Function() frm.lblCANBusStatusValu.Text = "Complete", 60000))
+            ' A valve is marked complete before its last events reach the form, so the list is waited for too.
+            Assert.True(WaitFor(Function() frm.lblCANBusStatusValu.Text = "Complete" AndAlso
+                                    frm.lvCANBusValves.Items.Cast(Of ListViewItem)().All(Function(it) it.SubItems(3).Text = "Test Complete"), 60000))
             For Each it As ListViewItem In frm.lvCANBusValves.Items
                 Assert.Equal({"2", "Test Complete"}, {it.SubItems(2).Text, it.SubItems(3).Text})
             Next
