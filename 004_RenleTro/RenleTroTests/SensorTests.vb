@@ -26,6 +26,7 @@ Public Class SensorTests
             Assert.Equal("PS100001", SerialNumber)
 
             Dim Sensor As New SensorComm()
+            Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
             Try
                 Sensor.Connect(New FTDIUSBConnection(SerialNumber, 9600, FTDI.Data_Bits.BITS_8, FTDI.Parity.PARITY_NONE, FTDI.Stop_Bits.STOP_BITS_1))
                 Assert.True(Sensor.IsConnected)
@@ -33,10 +34,13 @@ Public Class SensorTests
                 Assert.Equal("FW 2.10", Sensor.DeviceInfo.FirmwareVersion)
                 Assert.Equal("0-250 PSIG", Sensor.DeviceInfo.PressureRange)
 
+                ' A comma-decimal culture still reads "14.7" as 14.7.
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
                 Dim Pressure As New SensorComm.Pressure()
                 Assert.True(Sensor.GetPressure(Pressure))
                 Assert.Equal(14.7, Pressure.PressurePSIG, 3)
             Finally
+                Threading.Thread.CurrentThread.CurrentCulture = Culture
                 Sensor.Disconnect()
                 Sensor.Dispose()
                 File.Delete(DeviceList)
@@ -55,11 +59,13 @@ Public Class SensorTests
                           If(Cmd = "TC", {"+23.5", "000C" & vbCr},
                           If(Cmd = "H", {"45%" & vbCr}, {"?" & vbCr}))))
             Dim Sensor As New WatchportHComm()
+            Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
             Try
                 Sensor.Connect(New EthernetConnection("127.0.0.1", Device.Port))
                 Assert.True(Sensor.IsConnected)
                 Assert.Equal("Watchport/H", Sensor.DeviceName)
 
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
                 Dim Temp As New WatchportHComm.Temperature()
                 Assert.True(Sensor.GetTemperature(Temp))
                 Assert.Equal(23.5, Temp.TemperatureC, 3)
@@ -69,6 +75,7 @@ Public Class SensorTests
                 Assert.True(Sensor.GetHumidity(Humidity))
                 Assert.Equal(45, Humidity.Humidity)
             Finally
+                Threading.Thread.CurrentThread.CurrentCulture = Culture
                 Sensor.Disconnect()
                 Sensor.Dispose()
             End Try

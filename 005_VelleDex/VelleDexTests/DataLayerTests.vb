@@ -67,6 +67,11 @@ Public Class DataLayerTests
         Assert.Equal(CByte(1), got.HasDirection)
         Assert.Equal(CByte(0), got.HasPosition)
         Assert.Equal(DataRowState.Unchanged, got.RowState)
+        ' A write that fails after the shared connection opened leaves it closed for the next call.
+        got.TimeStamp = Date.MinValue                                        ' outside SQL Server's datetime range
+        Assert.False(clsDataManager.dmCanBusCommands.Update(got))
+        Assert.True(clsDataManager.dmCanBusCommands.Get_All(tbl))
+        got = tbl.Single(Function(r) r.CommandName = name)
 
         Assert.True(clsDataManager.dmCanBusCommands.Delete(got.Ident))
         Assert.False(clsDataManager.dmCanBusCommands.Delete(got.Ident))   ' 0 rows deleted is a failure

@@ -327,7 +327,7 @@ Public Class ProfileResultSetupTests
         For Each v In {(0, 1), (0, 1), (0, 0), (1, 1)}
             d.AddResultDetailRow(key, 1, v.Item1, "V" & v.Item1, v.Item2, "VCT-Complete", 70, 40, 14.7D, 0.5D, "cycle", Now)
         Next
-        d.AddResultDetailRow(key, 1, 0, "V0", 1, "Env-Log", 70, 40, 14.7D, 0, "env", Now)
+        d.AddResultDetailRow(key, 1, 0, "V0", 1, "Env-Log", 70, 40, 14.7D, 0, "env, logged", Now)
         taDtl.Update(d)
 
         Dim f = Shown(Of frmViewResults)()
@@ -354,6 +354,7 @@ Public Class ProfileResultSetupTests
             Dim lines = IO.File.ReadAllLines(csv)
             Assert.Equal("Result Name," & name, lines(0))
             Assert.Equal(5, lines.Count(Function(l) l.StartsWith("1,")))
+            Assert.Contains(lines, Function(l) l.Contains(",""env, logged"","))     ' a comma in a field is quoted
             IO.File.Delete(csv)
             Run(dtl, "btnNextDay_Click")
             Assert.Equal(0, dtl.DsSolvenexEnvironmentTest.ResultDetail.Count)    ' the day before holds none

@@ -278,6 +278,28 @@ Public Class RegularTestTests
         Finally
             dio.ShutdownWithWait(1000)
         End Try
+
+        ' A frame that reaches the client in two reads is still reported.
+        Dim board As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        board.Start()
+        Dim splitIO As New DigitalIO("127.0.0.1", CType(board.LocalEndpoint, Net.IPEndPoint).Port)
+        Dim splitGot As New Concurrent.ConcurrentBag(Of InputChange)
+        AddHandler splitIO.InputChanged, Sub(ic) splitGot.Add(ic)
+        splitIO.Start()
+        Try
+            Assert.True(WaitFor(Function() board.Pending(), 10000))
+            Using client = board.AcceptTcpClient(), stream = client.GetStream()
+                Dim xml = New InputChange(5, CByte(1)).XmlSerialize()
+                Dim frame = Text.Encoding.ASCII.GetBytes("[Msg:1:0:" & xml.Length & "]" & vbLf & xml)
+                stream.Write(frame, 0, 20)
+                Thread.Sleep(300)
+                stream.Write(frame, 20, frame.Length - 20)
+                Assert.True(WaitFor(Function() splitGot.Any(Function(i) i.Index = 5 AndAlso i.State = 1), 3000))
+            End Using
+        Finally
+            splitIO.ShutdownWithWait(1000)
+            board.Stop()
+        End Try
     End Sub
 
     <Fact>
