@@ -9,7 +9,6 @@ Public Class frmValveID
     Private mProfileKey As Integer = 0
     Private mResultMstrKey As Integer = 0
     Private mRecordType As String = "VALVE"
-    Private tmpTCCnt As Integer = 0
 
 
 #Region " Properties "
@@ -176,9 +175,6 @@ Public Class frmValveID
                                 tmpTCCount = tmpTCCount + 1
                             End If
                         Next
-                        ' Keeps the thermocouple reading count; AddMissing works from the
-                        ' gTCTemperature positions.
-                        tmpTCCnt = tmpTCCount
                         If tmpTCCount <> DsSolvenexEnvironmentTest.ResultValveID.Rows.Count Then
                             AddMissing()
                         End If
