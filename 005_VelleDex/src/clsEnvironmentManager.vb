@@ -344,7 +344,7 @@ Public Class clsEnvironmentManager
     Private Sub ProcessEvent(ByVal Ev As CtrlEvent)
         Dim RecType As String
         Dim RecDesc As String = ""
-        Dim RecDesc1 As String
+        Dim ResultDesc As String
         Dim ShutdownReason As String
 
         Try
@@ -531,9 +531,9 @@ Public Class clsEnvironmentManager
                     RaiseEvent StatusChange(Me, Ev.Data)
 
                 Case CtrlEventId.WriteEnvironmentResult
-                    RecDesc1 = ""
-                    If Not Ev.Data Is Nothing Then RecDesc1 = Ev.Data.ToString()
-                    WriteResultDtlRec(RecDesc1)
+                    ResultDesc = ""
+                    If Not Ev.Data Is Nothing Then ResultDesc = Ev.Data.ToString()
+                    WriteResultDtlRec(ResultDesc)
 
                 Case CtrlEventId.MaxTimeOut
                     mrwCurrentProfileDtl.Description = "Shutdown-MaxTimeOut"

@@ -1,7 +1,7 @@
 Public Class frmProfileDetails
     Private dsSolvenex As New dsSolvenexEnvironmentTest
-    Private taProfileDtl1 As New dsSolvenexEnvironmentTestTableAdapters.ProfileDetailTableAdapter
-    Private taProfileMstr1 As New dsSolvenexEnvironmentTestTableAdapters.ProfileMasterTableAdapter
+    Private taProfileDtl As New dsSolvenexEnvironmentTestTableAdapters.ProfileDetailTableAdapter
+    Private taProfileMstr As New dsSolvenexEnvironmentTestTableAdapters.ProfileMasterTableAdapter
     Private rwProfileMaster As dsSolvenexEnvironmentTest.ProfileMasterRow
     Private rwProfileMaster2 As dsSolvenexEnvironmentTest.ProfileMasterRow
     Private rwProfileDetail As dsSolvenexEnvironmentTest.ProfileDetailRow
@@ -25,7 +25,7 @@ Public Class frmProfileDetails
         None
     End Enum
 
-    Private frmHelp1 As frmProfileDtlHelp
+    Private frmHelp As frmProfileDtlHelp
 
 
     Public Property ProfileMasterRow1() As dsSolvenexEnvironmentTest.ProfileMasterRow
@@ -51,15 +51,15 @@ Public Class frmProfileDetails
         ' look to see whether help form is open
         ' if it is unload it
         Dim blnHelpFormLoaded As Boolean = False
-        ' Only the most recent help window is kept in frmHelp1, so only that one is closed here.
+        ' Only the most recent help window is kept in frmHelp, so only that one is closed here.
         For Each frm As Form In My.Application.OpenForms
             If frm.Name = "frmProfileDtlHelp" Then blnHelpFormLoaded = True
         Next
 
         If blnHelpFormLoaded Then
-            If frmHelp1 IsNot Nothing Then
-                frmHelp1.Close()
-                frmHelp1 = Nothing
+            If frmHelp IsNot Nothing Then
+                frmHelp.Close()
+                frmHelp = Nothing
             End If
         End If
 
@@ -71,7 +71,7 @@ Public Class frmProfileDetails
             Set_DBConnectionString()
             HideFields()
             If ProfileKey <> 0 Then
-                taProfileMstr1.FillByProfileKey(dsSolvenex.ProfileMaster, ProfileKey)
+                taProfileMstr.FillByProfileKey(dsSolvenex.ProfileMaster, ProfileKey)
                 ' Nothing is shown unless exactly one master row matches ProfileKey. A key of 0
                 ' leaves the form empty.
                 If dsSolvenex.ProfileMaster.Rows.Count = 1 Then
@@ -93,14 +93,14 @@ Public Class frmProfileDetails
 
     Private Sub Set_DBConnectionString()
         ProfileDetailTableAdapter.Connection.ConnectionString = My.Settings.SettingsConnectionString
-        taProfileDtl1.Connection.ConnectionString = My.Settings.SettingsConnectionString
-        taProfileMstr1.Connection.ConnectionString = My.Settings.SettingsConnectionString
+        taProfileDtl.Connection.ConnectionString = My.Settings.SettingsConnectionString
+        taProfileMstr.Connection.ConnectionString = My.Settings.SettingsConnectionString
     End Sub
 
     Private Sub GetDetailRecords()
 
         Try
-            taProfileDtl1.FillByProfileKey(dsSolvenex.ProfileDetail, rwProfileMaster.ProfileKey)
+            taProfileDtl.FillByProfileKey(dsSolvenex.ProfileDetail, rwProfileMaster.ProfileKey)
             tssRecCount.Text = " " + dsSolvenex.ProfileDetail.Rows.Count.ToString + " "
             If dsSolvenex.ProfileDetail.Rows.Count > 0 Then
                 ' Selecting the first row fires SelectionChanged, which loads that row into the
@@ -886,7 +886,7 @@ Public Class frmProfileDetails
         Try
             ' Update sends the added, changed and deleted rows of the table. Reloading afterwards
             ' brings back the rows as stored, renumbered steps included.
-            taProfileDtl1.Update(dsSolvenex.ProfileDetail)
+            taProfileDtl.Update(dsSolvenex.ProfileDetail)
             GetDetailRecords()
         Catch ex As Exception
             MsgBox("ProfileDetail.btnSaveList_Click error: " + ex.ToString, MsgBoxStyle.Critical, "Profile Detail Error")
@@ -928,12 +928,12 @@ Public Class frmProfileDetails
 
     Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
 
-        frmHelp1 = New frmProfileDtlHelp
+        frmHelp = New frmProfileDtlHelp
         ' The help window opens at the right edge of this form, 100 pixels below its top. With
         ' this form at Left 50 and Width 668, the help window's left edge is 718.
-        frmHelp1.tmpTop = Me.Top + 100
-        frmHelp1.tmpLeft = Me.Left + Me.Width
-        frmHelp1.Show()
+        frmHelp.tmpTop = Me.Top + 100
+        frmHelp.tmpLeft = Me.Left + Me.Width
+        frmHelp.Show()
 
     End Sub
 
