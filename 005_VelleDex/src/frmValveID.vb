@@ -206,18 +206,11 @@ Public Class frmValveID
         Dim found As Boolean = False
         Dim maxChk As Integer = 0
         Dim curIdx As Integer = 0
-        Dim tcSkip As New List(Of Integer)
         Try
             If mRecordType = "VALVE" Then
                 maxChk = rwProfMstr.ValveCount
             Else
-                maxChk = 0
-                For Each tmp As Double In gTCTemperature
-                    maxChk = maxChk + 1
-                    If tmp = Double.MaxValue Then
-                        tcSkip.Add(maxChk)
-                    End If
-                Next
+                maxChk = gTCTemperature.Length
             End If
 
             ' The expected numbers are 0 to ValveCount-1 for valves and the 1-based gTCTemperature
@@ -236,7 +229,7 @@ Public Class frmValveID
                     End If
 
                 Next
-                If found = False AndAlso Not tcSkip.Contains(nCtr) Then
+                If found = False AndAlso Not (mRecordType <> "VALVE" AndAlso gTCTemperature(nCtr - 1) = Double.MaxValue) Then
                     rwResultValveID = DsSolvenexEnvironmentTest.ResultValveID.NewResultValveIDRow
                     With rwResultValveID
                         .ResultMstrKey = mResultMstrKey
