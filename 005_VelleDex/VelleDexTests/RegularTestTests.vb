@@ -238,7 +238,7 @@ Public Class RegularTestTests
     Public Sub ValveTest_OpenVerification_FeedbackPasses_SilentValveFailsOnTimeout()
         Dim key = NewResultMaster("REG-VT-" & Guid.NewGuid().ToString("N").Substring(0, 8), 0)
         Dim dtl As New dsSolvenexEnvironmentTest.ProfileValveTestDtlDataTable()
-        Dim r0 = dtl.AddProfileValveTestDtlRow(0, 0, "Open", 1, 1, "Seconds", 1, "Seconds", 0, "Seconds", Now, 0, 4, 1)
+        Dim r0 = dtl.AddProfileValveTestDtlRow(0, 0, "Open", 3, 1, "Seconds", 1, "Seconds", 0, "Seconds", Now, 0, 4, 1)
         Dim r1 = dtl.AddProfileValveTestDtlRow(0, 1, "Open", 1, 1, "Seconds", 1, "Seconds", 0, "Seconds", Now, 1, 5, 1)
         Dim vt As New clsValveTest(r0, 22, key)
         vt.AddValves(r0, key)
@@ -247,8 +247,8 @@ Public Class RegularTestTests
         vt.ValveTestCount = 1
         vt.rwProfileDetl = New dsSolvenexEnvironmentTest.ProfileDetailDataTable().AddProfileDetailRow(0, 1, "None", "", 0, 0, 0, "", Now, "None", "", 0, 0, 0, "Seconds", "Seconds")
         Dim finished As New ManualResetEvent(False)
-        ' Only valve 0 (feedback pin 4) answers its open command.
-        AddHandler vt.ValveCycle, Sub(v, onOff) If onOff AndAlso v.ValveNbr = 0 Then vt.ReceivedValveResponse(4)
+        ' Only valve 0 (feedback pin 4) answers its open command, 1.2 s after it.
+        AddHandler vt.ValveCycle, Sub(v, onOff) If onOff AndAlso v.ValveNbr = 0 Then Tasks.Task.Delay(1200).ContinueWith(Sub(tk) vt.ReceivedValveResponse(4))
         AddHandler vt.ValveCycleTestComplete, Sub(t, all) If all Then finished.Set()
         vt.StartTest()
         Assert.True(finished.WaitOne(10000))
@@ -261,6 +261,20 @@ Public Class RegularTestTests
         Assert.Equal(1, rows.Single(Function(r) r.RecordType = "VCT-Complete" AndAlso r.ValveNbr = 0).ValveTestResult)
         Assert.Equal(0, rows.Single(Function(r) r.RecordType = "VCT-Complete" AndAlso r.ValveNbr = 1).ValveTestResult)
         Assert.Contains(rows, Function(r) r.RecordType = "VCT-ValveFailed" AndAlso r.ValveNbr = 1)
+
+        ' The response time, in ms from the open command to the feedback, also in the manager's
+        ' shutdown record for a valve left open.
+        Dim mgr As New clsValveTestManager() With {.rwProfileDetl = vt.rwProfileDetl, .ProfileDtl_LastStep = 1}
+        Dim taRM As New ResultMasterTableAdapter() : taRM.Connection.ConnectionString = CS
+        Dim rm As New dsSolvenexEnvironmentTest.ResultMasterDataTable()
+        taRM.FillByAllRows(rm)
+        mgr.rwResultMstr = rm.Single(Function(r) r.ResultMstrKey = key)
+        mgr.WriteTestResultRec(vt.ValvesInGroup(0), "Open")
+        rows = ResultRows(key)
+        For Each recType In {"VCT-ReceivedInput", "ValveTest-ShutDown"}
+            Dim rt = recType
+            Assert.InRange(rows.Single(Function(r) r.RecordType = rt AndAlso r.ValveNbr = 0).ValveResponseTime, 1150D, 2500D)
+        Next
     End Sub
 
     <Fact>

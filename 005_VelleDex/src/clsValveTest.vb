@@ -859,9 +859,9 @@ Public Class clsValveTest
                 .Pressure = CDec(gCurrentPressure)
 
                 If Me.VerificationType.ToUpper = "OPEN" Then
-                    tspValveRespTime = Me.OpenValveTime - Me.OpenVerificationTime
+                    tspValveRespTime = Me.OpenVerificationTime - Me.OpenValveTime
                 ElseIf Me.VerificationType.ToUpper = "CLOSE" Then
-                    tspValveRespTime = Me.CloseValveTime - Me.CloseVerificationTime
+                    tspValveRespTime = Me.CloseVerificationTime - Me.CloseValveTime
                 End If
 
                 .ValveResponseTime = Decimal.Zero
@@ -929,9 +929,9 @@ Public Class clsValveTest
                         ' Any verification type other than OPEN uses the close times, including
                         ' NONE.
                         If Me.VerificationType.ToUpper = "OPEN" Then
-                            tspValveRespTime = mclsValve.OpenValveTime - mclsValve.OpenVerificationTime
+                            tspValveRespTime = mclsValve.OpenVerificationTime - mclsValve.OpenValveTime
                         Else
-                            tspValveRespTime = mclsValve.CloseValveTime - mclsValve.CloseVerificationTime
+                            tspValveRespTime = mclsValve.CloseVerificationTime - mclsValve.CloseValveTime
                         End If
                         ' As in the group writer, only VCT-ReceivedInput records carry a response
                         ' time.

@@ -681,14 +681,12 @@ Public Class clsValveTestManager : Inherits ThreadManager
                     ' Case-insensitive, so "open" and "Open" both select the open times; any other
                     ' value uses the close times.
                     If pVerifyType.ToUpper = "OPEN" Then
-                        ts = pValve.OpenValveTime - pValve.OpenVerificationTime
+                        ts = pValve.OpenVerificationTime - pValve.OpenValveTime
                     Else
-                        ts = pValve.CloseValveTime - pValve.CloseVerificationTime
+                        ts = pValve.CloseVerificationTime - pValve.CloseValveTime
 
                     End If
-                    ' TimeSpan.Milliseconds is only the millisecond component, 0 to 999, so a 1.25
-                    ' s response is stored as 250 and whole seconds are dropped.
-                    .ValveResponseTime = ts.Milliseconds
+                    .ValveResponseTime = CDec(ts.TotalMilliseconds)
 
                     .Description = "Valve Test Complete - Shutting Down"
                     .TimeStamp = Now
