@@ -153,8 +153,18 @@ Public Class ProfileResultSetupTests
             f.lstProfiles.SelectedItem = regName
             Application.DoEvents()
             Assert.Equal(3, f.cboStopTestOn.Items.Count)
-            f.cboStopTestOn.SelectedItem = "Environment Cycles"
             f.txtProfileDescription.Text = "edited"
+            ' A refused save keeps the edits, and a combo left empty saves nothing.
+            f.cboStopTestOn.SelectedItem = "Valve Test Cycles"
+            f.nudValveTestCount.Value = 0
+            AnswerDialogs()
+            Run(f, "btnSaveProfile_Click")
+            Assert.Equal("edited", f.txtProfileDescription.Text)
+            f.cboEnvironmentUOM.SelectedIndex = -1
+            Run(f, "btnSaveProfile_Click")
+            Assert.Equal("", ProfileByName(regName).Description)
+            f.cboEnvironmentUOM.SelectedIndex = 1
+            f.cboStopTestOn.SelectedItem = "Environment Cycles"
             Run(f, "btnSaveProfile_Click")
             reg = ProfileByName(regName)
             Assert.Equal("Environment Cycles", reg.StopTestOn)
@@ -166,9 +176,15 @@ Public Class ProfileResultSetupTests
             Assert.Equal(0, StepsOf(reg.ProfileKey).Count)
             Assert.Equal(0, ValveRowsOf(reg.ProfileKey))
 
+            ' Deleting the only profile left leaves no row for edits to target.
+            Dim taPM As New ProfileMasterTableAdapter() : taPM.Connection.ConnectionString = CS
+            Dim others As New dsSolvenexEnvironmentTest.ProfileMasterDataTable() : taPM.Fill(others)
+            For Each r In others.Where(Function(p) p.ProfileName <> canName).ToList() : r.Delete() : Next
+            taPM.Update(others)
             f.lstProfiles.SelectedItem = canName
             Run(f, "btnDelete_Click")
             Assert.Null(ProfileByName(canName))
+            Assert.Null(f.rwSelected)
         Finally
             f.Close()
         End Try
@@ -209,6 +225,7 @@ Public Class ProfileResultSetupTests
         Dim v0 = dt.Single(Function(r) r.ValveNbr = 0)
         Assert.Equal({"Open", "Seconds", "Minutes", "Times"}, {v0.VerificationType, v0.OpenValveIncrement, v0.CloseValveIncrement, v0.RepeatIncrement})
         Assert.Equal({3, 2, 4, 3, 4, 5, 1}, {v0.TimeOut, v0.OpenValveValue, v0.CloseValveValue, v0.RepeatValue, v0.Controlpin, v0.FeedBackPin, v0.ValveGroup})
+        v0.SetRepeatIncrementNull() : ta.Update(dt)
 
         Dim g = Shown(setup)
         Try
@@ -216,9 +233,15 @@ Public Class ProfileResultSetupTests
             Assert.Equal(4D, g.nudCloseFor01.Value)
             Assert.Equal(5D, g.nudFeedBack01.Value)
             Assert.Equal("Close", g.cboVerTest02.Text)
+            ' A unit stored as null takes the one picked for it.
+            g.cboRepeatFor01.SelectedItem = "Hours"
+            Run(g, "Save_Click")
+            Assert.Equal("1 Records updated.", g.tssMessage.Text)
         Finally
             g.Close()
         End Try
+        dt.Clear() : ta.FillByProfileKey(dt, prof.ProfileKey)
+        Assert.Equal("Hours", dt.Single(Function(r) r.ValveNbr = 0).RepeatIncrement)
     End Sub
 
     <Fact>

@@ -169,8 +169,8 @@ Public Class frmTestProfile
     End Sub
 
     ''' <summary>
-    ''' Finds rwSelected by the selected list name, or takes row 0 when nothing is selected, which
-    ''' needs a non-empty table. It then shows or hides the environment controls for the valve type.
+    ''' Finds rwSelected by the selected list name, or takes row 0 when nothing is selected (none when
+    ''' the table is empty). It then shows or hides the environment controls for the valve type.
     ''' </summary>
     Private Sub SetSelectedRow()
         Try
@@ -192,8 +192,8 @@ Public Class frmTestProfile
                     End If
                 Next
             Else
-                'Set the rwSelected row as the first in the ProfileMaster Table
-                rwSelected = CType(dsSolvenex.ProfileMaster.Rows(0), dsSolvenexEnvironmentTest.ProfileMasterRow)
+                'Set the rwSelected row as the first in the ProfileMaster Table, or none when it is empty
+                rwSelected = dsSolvenex.ProfileMaster.FirstOrDefault()
             End If
 
 
@@ -414,8 +414,7 @@ Public Class frmTestProfile
 
     ''' <summary>
     ''' Fills in null MaxTimeUOM/StopTestOn and forces the unused counts to -1. Some values are
-    ''' corrected in place, only some failures return False, and an exception returns the value held
-    ''' so far, which starts as True.
+    ''' corrected in place, only some failures return False, and an exception returns False.
     ''' </summary>
     Private Function ValidateData() As Boolean
         ValidateData = True
@@ -533,6 +532,7 @@ Public Class frmTestProfile
 
         Catch ex As Exception
             RenleTro.Logger.AppLogger.LogMsgUncond(RenleTro.Logger.LogLevel.Error, "frmTestProfile.ValidateData:  {0}", ex.ToString)
+            ValidateData = False
         End Try
 
     End Function
@@ -678,9 +678,11 @@ Public Class frmTestProfile
                         taProfileMaster.Update(dsSolvenex.ProfileMaster)
                     End If
                 End If
+            Else
+                Return
             End If
 
-            ' Runs whether or not validation passed or anything was written.
+            ' Runs after a valid save, whether or not anything was written.
             Call GetAllProfiles()
             Dim insInd As Integer = 0
 

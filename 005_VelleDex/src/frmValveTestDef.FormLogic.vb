@@ -447,18 +447,16 @@ Partial Public Class frmValveTestDef
                     ' rows, because it was filled by profile key.
                     If .ValveNbr = GetValveNbr(pPanel) Then
                         If .ProfileKey <> mProfileMstrKey Then .ProfileKey = mProfileMstrKey
-                        ' These columns are overwritten only when they already hold a value, so a
-                        ' null one stays null. The control pin, feedback pin and group below are
-                        ' also set when null.
-                        If Not .IsVerificationTypeNull AndAlso lVerType <> .VerificationType Then .VerificationType = lVerType
-                        If Not .IsTimeOutNull AndAlso .TimeOut <> lTimeOut Then .TimeOut = lTimeOut
-                        If Not .IsOpenValveValueNull AndAlso .OpenValveValue <> lOpenForVal Then .OpenValveValue = lOpenForVal
-                        If Not .IsOpenValveIncrementNull AndAlso .OpenValveIncrement <> lOpenFor Then .OpenValveIncrement = lOpenFor
-                        If Not .IsCloseValveValueNull AndAlso .CloseValveValue <> lCloseForVal Then .CloseValveValue = lCloseForVal
-                        If Not .IsCloseValveIncrementNull AndAlso .CloseValveIncrement <> lCloseFor Then .CloseValveIncrement = lCloseFor
+                        ' Each column is set when it is null or differs from the screen.
+                        If .IsVerificationTypeNull OrElse lVerType <> .VerificationType Then .VerificationType = lVerType
+                        If .IsTimeOutNull OrElse .TimeOut <> lTimeOut Then .TimeOut = lTimeOut
+                        If .IsOpenValveValueNull OrElse .OpenValveValue <> lOpenForVal Then .OpenValveValue = lOpenForVal
+                        If .IsOpenValveIncrementNull OrElse .OpenValveIncrement <> lOpenFor Then .OpenValveIncrement = lOpenFor
+                        If .IsCloseValveValueNull OrElse .CloseValveValue <> lCloseForVal Then .CloseValveValue = lCloseForVal
+                        If .IsCloseValveIncrementNull OrElse .CloseValveIncrement <> lCloseFor Then .CloseValveIncrement = lCloseFor
 
-                        If Not .IsRepeatValueNull AndAlso .RepeatValue <> lRepeatForVal Then .RepeatValue = lRepeatForVal
-                        If Not .IsRepeatIncrementNull AndAlso .RepeatIncrement <> lRepeatFor Then .RepeatIncrement = lRepeatFor
+                        If .IsRepeatValueNull OrElse .RepeatValue <> lRepeatForVal Then .RepeatValue = lRepeatForVal
+                        If .IsRepeatIncrementNull OrElse .RepeatIncrement <> lRepeatFor Then .RepeatIncrement = lRepeatFor
                         If Not .IsControlpinNull Then
                             If .Controlpin <> lControlPin Then .Controlpin = lControlPin
                         Else
