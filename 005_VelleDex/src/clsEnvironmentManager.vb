@@ -1082,13 +1082,16 @@ Public Class clsEnvironmentManager
         AppLogger.LogMsg(LogLevel.DEBUG, "clsEnvironmentManager.SetStepStatus: CurStep.TempPhaseStat={0}; CurStep.HumidPhaseStat={1}", CurStep.TempPhaseStat.ToString, CurStep.HumidPhaseStat.ToString)
         ' A step ends only when one phase is Complete and the other is Complete or Idle. And binds
         ' tighter than Or, so each pair is tested on its own. If both phases are Idle, or either
-        ' is still Running, nothing happens here.
-        If CurStep.TempPhaseStat = TestStep.PhaseStatus.Complete And CurStep.HumidPhaseStat = TestStep.PhaseStatus.Complete Or CurStep.TempPhaseStat = TestStep.PhaseStatus.Idle And CurStep.HumidPhaseStat = TestStep.PhaseStatus.Complete Or CurStep.TempPhaseStat = TestStep.PhaseStatus.Complete And CurStep.HumidPhaseStat = TestStep.PhaseStatus.Idle Then
-            ' Mark done, step complete, write result
-            CurStep.Status = TestStep.StepStatus.Complete
-            mEventQueue.Enqueue(New CtrlEvent(CtrlEventId.StepComplete))
-            RaiseEvent InputChanged(TestStep.StepStatus.Complete)
-        End If
+        ' is still Running, nothing happens here. The two step timers call this on pool threads,
+        ' so the lock and the Status test let only the first caller end the step.
+        SyncLock CurStep
+            If CurStep.Status <> TestStep.StepStatus.Complete AndAlso (CurStep.TempPhaseStat = TestStep.PhaseStatus.Complete And CurStep.HumidPhaseStat = TestStep.PhaseStatus.Complete Or CurStep.TempPhaseStat = TestStep.PhaseStatus.Idle And CurStep.HumidPhaseStat = TestStep.PhaseStatus.Complete Or CurStep.TempPhaseStat = TestStep.PhaseStatus.Complete And CurStep.HumidPhaseStat = TestStep.PhaseStatus.Idle) Then
+                ' Mark done, step complete, write result
+                CurStep.Status = TestStep.StepStatus.Complete
+                mEventQueue.Enqueue(New CtrlEvent(CtrlEventId.StepComplete))
+                RaiseEvent InputChanged(TestStep.StepStatus.Complete)
+            End If
+        End SyncLock
     End Sub
 
     ''' <summary>
