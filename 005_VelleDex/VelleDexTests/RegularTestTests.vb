@@ -272,8 +272,7 @@ Public Class RegularTestTests
         mgr.WriteTestResultRec(vt.ValvesInGroup(0), "Open")
         rows = ResultRows(key)
         For Each recType In {"VCT-ReceivedInput", "ValveTest-ShutDown"}
-            Dim rt = recType
-            Assert.InRange(rows.Single(Function(r) r.RecordType = rt AndAlso r.ValveNbr = 0).ValveResponseTime, 1150D, 2500D)
+            Assert.InRange(rows.Single(Function(r) r.RecordType = recType AndAlso r.ValveNbr = 0).ValveResponseTime, 1150D, 2500D)
         Next
     End Sub
 
